@@ -1,0 +1,27 @@
+#!/bin/bash
+# Installs what a clean machine lacks, builds both programs with their stand-ins, runs all tests.
+set -e
+cd "$(dirname "$0")"
+need=""
+for p in mono-complete xvfb xauth xdg-utils; do dpkg -s "$p" >/dev/null 2>&1 || need="$need $p"; done
+if [ -n "$need" ]; then
+  sudo=""; [ "$(id -u)" = 0 ] || sudo=sudo
+  $sudo apt-get update -q
+  DEBIAN_FRONTEND=noninteractive $sudo apt-get install -y -q $need
+fi
+passed=0; failed=0
+for project in tests/*/*.vbproj; do
+  dotnet build "$project" -nologo -v q
+  name=$(basename "$project" .vbproj)
+  out="$(dirname "$project")/bin/Debug/net48"
+  log=$(mktemp)
+  (cd "$out" && MONO_IOMAP=all xvfb-run -a -s "-screen 0 1024x768x24" \
+     mono xunit.console.exe "$name.dll" -noshadow -noappdomain) 2>&1 | tee "$log" || true
+  totals=$(grep -o "Total: [0-9]*, Errors: [0-9]*, Failed: [0-9]*, Skipped: [0-9]*" "$log" | tail -1)
+  read -r total errors fails skipped <<< "$(echo "$totals" | tr -dc '0-9 ' | tr -s ' ')"
+  if [ -z "$total" ]; then total=0; errors=1; fails=0; skipped=0; fi
+  passed=$((passed + total - errors - fails - skipped)); failed=$((failed + errors + fails))
+  rm -f "$log"
+done
+echo "$passed passed, $failed failed"
+[ "$failed" = 0 ]
