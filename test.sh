@@ -15,7 +15,10 @@ for project in tests/*/*.vbproj; do
   name=$(basename "$project" .vbproj)
   out="$(dirname "$project")/bin/Debug/net48"
   log=$(mktemp)
-  (cd "$out" && MONO_IOMAP=all xvfb-run -a -s "-screen 0 1024x768x24" \
+  screen=1024x768x24
+  # AimsMobile runs only in the device's screen size.
+  case "$name" in AimsMobile*) screen=240x320x24 ;; esac
+  (cd "$out" && MONO_IOMAP=all xvfb-run -a -s "-screen 0 $screen" \
      mono xunit.console.exe "$name.dll" -noshadow -noappdomain) 2>&1 | tee "$log" || true
   totals=$(grep -o "Total: [0-9]*, Errors: [0-9]*, Failed: [0-9]*, Skipped: [0-9]*" "$log" | tail -1)
   read -r total errors fails skipped <<< "$(echo "$totals" | tr -dc '0-9 ' | tr -s ' ')"

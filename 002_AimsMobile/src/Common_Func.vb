@@ -1,6 +1,11 @@
 Option Compare Text
 
 Module Common_Func
+    ' Kinds of message DisplayMessage shows.
+    Public Enum enMessage
+        ErrorMsg = 1
+    End Enum
+
     'Round The Decimal Value
     Public Function MyRound(ByVal DecVal As Decimal) As Decimal
         DecVal = Math.Round((DecVal), 2)

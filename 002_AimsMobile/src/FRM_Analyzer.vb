@@ -13,7 +13,7 @@ Public Class FRM_Analyzer
     ''' <summary>
     ''' The working copy of the data file is kept next to the executable under a fixed name.
     ''' </summary>
-    Dim fullAppPath As String = Path.GetDirectoryName([Assembly].GetExecutingAssembly().GetName().CodeBase)
+    Dim fullAppPath As String = Path.GetDirectoryName([Assembly].GetExecutingAssembly().Location)
     Dim FilePath As String = fullAppPath + "\AnalyzerData.txt"
     Dim Tbot As Decimal = 0
     Dim TSold As Decimal = 0

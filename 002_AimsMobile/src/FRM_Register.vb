@@ -1,6 +1,6 @@
 Public Class FRM_Register
     Dim Domain As String = "http://www.bluewingsoft.example/aim"
-    Dim fullAppPath As String = System.IO.Path.GetDirectoryName(System.Reflection.Assembly.GetExecutingAssembly().GetName().CodeBase)
+    Dim fullAppPath As String = System.IO.Path.GetDirectoryName(System.Reflection.Assembly.GetExecutingAssembly().Location)
 
     Private Sub FRM_Register_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         MsgBox("Welcome to Aimotionless Investment Manager (AIM) Activation")

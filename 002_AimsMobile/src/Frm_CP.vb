@@ -489,7 +489,7 @@ Partial Public Class Frm_CP
         Try
             ' The data files are found in a Data folder next to the running assembly.
             DBCon = System.IO.Path.GetDirectoryName( _
-                System.Reflection.Assembly.GetExecutingAssembly.GetName.CodeBase)
+                System.Reflection.Assembly.GetExecutingAssembly.Location)
             'UsrP_Data
             dsUSR.ReadXml(DBCon & "\Data\USR_P_Data.xml")
             ' The new ID is the first column of the last Portfolio row plus one. The file must

@@ -18,7 +18,7 @@ Public Class Frm_Exp_Imp
     ''' <summary>
     ''' The folder holding the executing assembly; all data files sit in its "\Data" subfolder.
     ''' </summary>
-    Dim fullAppPath As String = IO.Path.GetDirectoryName(System.Reflection.Assembly.GetExecutingAssembly().GetName().CodeBase)
+    Dim fullAppPath As String = IO.Path.GetDirectoryName(System.Reflection.Assembly.GetExecutingAssembly().Location)
 
     Private Sub Btn_Next_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Btn_Next.Click
 

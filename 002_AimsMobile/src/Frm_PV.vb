@@ -84,7 +84,7 @@ Partial Public Class Frm_PV
     ''' Evaluated once per form instance, before the constructor body runs. It gives the folder that
     ''' holds the executing assembly, because the Compact Framework has no Application.StartupPath.
     ''' </summary>
-    Private fullAppPath As String = System.IO.Path.GetDirectoryName(System.Reflection.Assembly.GetExecutingAssembly.GetName.CodeBase)
+    Private fullAppPath As String = System.IO.Path.GetDirectoryName(System.Reflection.Assembly.GetExecutingAssembly.Location)
 
     ''' <summary>
     ''' The controls declared above stay Nothing until InitializeComponent creates them. No field

@@ -61,10 +61,10 @@ Public Class MainFrm
     End Sub
 
     ''' <summary>
-    ''' CodeBase includes the executable's file name, and GetDirectoryName strips it. The Data
+    ''' Location includes the executable's file name, and GetDirectoryName strips it. The Data
     ''' folder therefore sits beside the program.
     ''' </summary>
-    Private fullAppPath As String = Path.GetDirectoryName(GetExecutingAssembly.GetName().CodeBase)
+    Private fullAppPath As String = Path.GetDirectoryName(GetExecutingAssembly.Location)
     ''' <summary>
     ''' Recreates only the files that are missing. Existing files are left untouched, even if their
     ''' content is damaged. The order matters: each schema template must be written before the data

@@ -5,7 +5,7 @@ Public Class RPT_Frm
     ''' <summary>
     ''' Data files are read from the Data folder beside the executing assembly.
     ''' </summary>
-    Dim fullAppPath As String = System.IO.Path.GetDirectoryName(Assembly.GetExecutingAssembly().GetName().CodeBase)
+    Dim fullAppPath As String = System.IO.Path.GetDirectoryName(Assembly.GetExecutingAssembly().Location)
     Dim Dset As DataSet
     'Portfilio
     Dim PN As String = "", PD As String = "", PT As String = ""

@@ -17,7 +17,7 @@ Public Class Splash_Screen
 
 
     End Sub
-    Dim fullAppPath As String = Path.GetDirectoryName(Assembly.GetExecutingAssembly.GetName.CodeBase)
+    Dim fullAppPath As String = Path.GetDirectoryName(Assembly.GetExecutingAssembly.Location)
 
     Private Sub Tmr_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Tmr.Tick
 
