@@ -10,12 +10,18 @@ case "$1" in
   *) echo "usage: $0 aim|mobile" >&2; exit 2 ;;
 esac
 dotnet build "$project" -nologo -v q
+# The web stand-in answers the program's requests as its HTTP proxy, with prices from
+# stubs/WebStandIn/prices.csv (symbol,price lines; edit it freely, it is read for each request).
+dotnet build stubs/WebStandIn/WebStandIn.vbproj -nologo -v q
+mono stubs/WebStandIn/bin/Debug/net48/WebStandIn.exe 8642 "$PWD/stubs/WebStandIn/prices.csv" & web=$!
+trap 'kill $web' EXIT
+export http_proxy=http://127.0.0.1:8642
 cd "$(dirname "$project")/bin/Debug/net48"
 export MONO_IOMAP=all
 if [ "$1" = mobile ]; then
   export DISPLAY=${MOBILE_DISPLAY:-:77}
   Xvfb "$DISPLAY" -screen 0 240x320x24 -nolisten tcp & screen=$!
-  trap 'kill $screen' EXIT
+  trap 'kill $web $screen' EXIT
   sleep 1
   mono "$exe"
 elif [ -n "$DISPLAY" ]; then mono "$exe"; else xvfb-run -a -s "-screen 0 1024x768x24" mono "$exe"; fi

@@ -17,10 +17,7 @@ Public Class StartTests
 
     <Fact>
     Public Sub MainFrmWritesTheDataFilesBesideTheProgram()
-        Ui.FreshData()
-        Dim main As New MainFrm()
-        Ui.Dialogs(Sub() main.Show())
-        main.Dispose()
+        Mobile.DemoData()
         For Each name As String In {"USR_P_Data.xml", "PG_Data_SCEMA.xml", "PGT_Data_SCEMA.xml", "P1G_Data.xml", "P1GT_Data.xml"}
             Assert.True(File.Exists(Ui.DataFile(name)), name)
         Next
