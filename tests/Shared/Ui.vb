@@ -55,6 +55,11 @@ Public Module Ui
         Return texts
     End Function
 
+    ''' <summary>Clicks a control that has no PerformClick, such as a label.</summary>
+    Public Sub Click(ByVal target As Control)
+        GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(target, {EventArgs.Empty})
+    End Sub
+
     Public Function DataFile(ByVal name As String) As String
         Return Path.Combine(Application.StartupPath, "Data", name)
     End Function
