@@ -365,6 +365,8 @@ Public Class CP_Wizard
                 ' value.
                 _Row.Item("Rate") = Math.Round(Convert.ToDecimal(Trim(TB4_SecSR1.Text)), 2)
                 CPGridTbl.Rows.Add(_Row)
+                ' Bound again: Mono's read-only DataGrid loses track of a table that was empty.
+                CPGrid.DataSource = Nothing : CPGrid.DataSource = CPGridTbl
                 CPGrid.Select(CPGridTbl.Rows.Count - 1)
                 TP4ToTSec.Text = "Total Securities : " & CPGridTbl.Rows.Count()
                 'Align Remove
@@ -691,6 +693,8 @@ Public Class CP_Wizard
             'Flush Grid
             CPGridTbl.Clear()
             If CPFileReading(VTmpFile) Then
+                ' Bound again: Mono's read-only DataGrid loses track of a table that was empty.
+                CPGrid.DataSource = Nothing : CPGrid.DataSource = CPGridTbl
                 GetSumRates()
                 TP4ToTSec.Text = "Total Securities : " & CPGridTbl.Rows.Count()
             Else

@@ -67,6 +67,8 @@ Partial Public Class PT_Wizard
             ' Rates start at zero, so tab 2 cannot be passed until each one is set above zero.
             rw.Item("Rate") = "0.00"
             CPGridTbl.Rows.Add(rw)
+            ' Bound again: Mono's read-only DataGrid loses track of a table that was empty.
+            CPGrid.DataSource = Nothing : CPGrid.DataSource = CPGridTbl
             Me.CPGrid.Select(0)
             TP3ToTSec.Text = "Total Securities : " & CPGridTbl.Rows.Count
         Next
