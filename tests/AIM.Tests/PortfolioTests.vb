@@ -29,15 +29,21 @@ Public Class PortfolioTests
         Return Ui.ReadData(file).Tables(table).Select("PORTFOLIO_ID = " & id).Last()
     End Function
 
-    <Fact>
-    Public Sub CreateWithTypedSecurities()
+    ''' <summary>The demo data and portfolio 2, "Growth": MSFT at 20 and IBM at 10, ready to finish.</summary>
+    Friend Shared Function Growth() As CP_Wizard
         Ui.FreshData()
         Dim main As New MainFrm()
         main.Show()
-        Dim wizard As CP_Wizard = CreatePortfolio("Growth", Sub(w)
-                                                               TypeIn(w, "MSFT", "20")
-                                                               TypeIn(w, "IBM", "10")
-                                                           End Sub)
+        main.Dispose()
+        Return CreatePortfolio("Growth", Sub(w)
+                                             TypeIn(w, "MSFT", "20")
+                                             TypeIn(w, "IBM", "10")
+                                         End Sub)
+    End Function
+
+    <Fact>
+    Public Sub CreateWithTypedSecurities()
+        Dim wizard As CP_Wizard = Growth()
         ' 5000 buys 166 units at 30; the 20 left and the reserve less commission make 5010.
         Assert.Equal("4980", wizard.TP5_PSV_V.Text)
         Assert.Equal("5010", wizard.TP5_PCR_V.Text)
@@ -54,7 +60,6 @@ Public Class PortfolioTests
         Assert.Equal({"4980", "498", "166", "5010", "9990", "9990.00", "Buy"},
                      {graph("STK_VALUE"), graph("SAFE"), graph("SHR_OWNED"), graph("CASH"), graph("PORTFOLIO_VALUE"), graph("LSI_PORTFOLIO_VALUE"), graph("BUY_SELL_HOLD")})
         Assert.Equal(2, Ui.ReadData("P2GT_Data.xml").Tables("PORTFOLIO_TRANS_DETAIL").Rows.Count)
-        main.Dispose()
     End Sub
 
     <Fact>
@@ -93,5 +98,80 @@ Public Class PortfolioTests
         Assert.Equal({"Initial Invested Cash Must Be Greater Then 100 "}, Ui.Dialogs(Sub() wizard.Btn_Next.PerformClick()))
         Assert.Equal(3, wizard.W_TC.SelectedIndex)
         wizard.Dispose()
+    End Sub
+
+    <Fact>
+    Public Sub EditRenamesAndRefusesAnEmptyName()
+        Growth().Btn_Next.PerformClick()
+        Dim manager As New PT_Manager()
+        manager.Show()
+        Assert.Equal("Growth", manager.PM_PT.Text)
+        manager.PM_PT.Text = " "
+        Assert.Equal({"Portfolio Name Cannot Be Empty"}, Ui.Dialogs(Sub() manager.BTN_Save.PerformClick()))
+        manager.PM_PT.Text = "Income"
+        manager.PM_PD.Text = ""
+        manager.BTN_Save.PerformClick()
+        Dim portfolio As DataRow = Row("USR_P_Data.xml", "Portfolio", 2)
+        Assert.Equal({"Income", "None"}, {portfolio("Portfolio_Name"), portfolio("Portfolio_Description")})
+    End Sub
+
+    Private Shared Sub ExportImport(ByVal import As Boolean, ByVal file As String)
+        Dim wizard As New Frm_ExpImp()
+        wizard.Show()
+        wizard.Btn_Next.PerformClick()
+        wizard.RD1.Checked = import
+        wizard.Btn_Next.PerformClick()
+        If Not import Then wizard.Btn_Next.PerformClick()
+        wizard.DataFile.Text = file
+        wizard.Btn_Next.PerformClick()
+        Assert.Equal("&Finish", wizard.Btn_Next.Text)
+        wizard.Btn_Next.PerformClick()
+    End Sub
+
+    Private Shared Function Rows(ByVal table As DataTable) As IEnumerable(Of String)
+        ' Every column but the portfolio's ID, which the import renumbers.
+        Return table.Rows.Cast(Of DataRow)().Select(
+            Function(r) String.Join("|", table.Columns.Cast(Of DataColumn)().Where(Function(c) c.ColumnName <> "PORTFOLIO_ID").Select(Function(c) r(c))))
+    End Function
+
+    <Fact>
+    Public Sub ExportedPortfolioImportsUnderTheNextID()
+        Growth().Btn_Next.PerformClick()
+        Dim file As String = Path.Combine(Path.GetTempPath(), "aim-export.xml")
+        ExportImport(False, file)
+        ExportImport(True, file)
+        Assert.Equal("EXP/IMP-Growth", Row("USR_P_Data.xml", "Portfolio", 3)("Portfolio_Name"))
+        Assert.Equal(2, Ui.ReadData("USR_P_Data.xml").Tables("Portfolio_Details").Select("PORTFOLIO_ID = 3").Length)
+        For Each name As String In {"G_Data.xml", "GT_Data.xml"}
+            Dim exported As DataSet = Ui.ReadData("P2" & name)
+            Dim imported As DataSet = Ui.ReadData("P3" & name)
+            For Each table As DataTable In exported.Tables
+                Assert.Equal(Rows(table), Rows(imported.Tables(table.TableName)))
+                Assert.All(imported.Tables(table.TableName).Rows.Cast(Of DataRow)(), Sub(r) Assert.Equal("3", r("PORTFOLIO_ID")))
+            Next
+        Next
+        IO.File.Delete(file)
+    End Sub
+
+    <Fact>
+    Public Sub ReportSumsTheDemoPortfolio()
+        Ui.FreshData()
+        Dim main As New MainFrm()
+        main.Show()
+        main.Dispose()
+        Dim report As New FRM_P_Trans_Det()
+        report.Show()
+        ' Mono 6.8 hands no document to xdg-open: Process.Start refuses the written report.
+        Assert.Throws(Of ComponentModel.Win32Exception)(Sub() report.BTN_New.PerformClick())
+        Dim html As String = File.ReadAllText(Ui.DataFile("Report.htm"))
+        ' Twelve rows; bought 75+427+490+543+653, sold 424+226+582; 16934 against 10000 put in.
+        Assert.Contains("1-Dec-06", html)
+        For Each figure As String In {"Total Bot : </td><td nowrap=""nowrap"" bordercolor=""#F8F8F8"">2188",
+                                      "Total Sold : </td><td nowrap=""nowrap"" bordercolor=""#F8F8F8"">1232",
+                                      "(Loss) : </td><td nowrap=""nowrap"" bordercolor=""#F8F8F8"">6934",
+                                      "Simple Return : </td><td nowrap=""nowrap"" bordercolor=""#F8F8F8"">69<"}
+            Assert.Contains(figure, html)
+        Next
+        report.Dispose()
     End Sub
 End Class
