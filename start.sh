@@ -10,12 +10,9 @@ case "$1" in
   *) echo "usage: $0 aim|mobile" >&2; exit 2 ;;
 esac
 dotnet build "$project" -nologo -v q
-# The web stand-in answers the program's requests as its HTTP proxy, with prices from
-# stubs/WebStandIn/prices.csv (symbol,price lines; edit it freely, it is read for each request).
-dotnet build stubs/WebStandIn/WebStandIn.vbproj -nologo -v q
-mono stubs/WebStandIn/bin/Debug/net48/WebStandIn.exe 8642 "$PWD/stubs/WebStandIn/prices.csv" & web=$!
-trap 'kill $web' EXIT
-export http_proxy=http://127.0.0.1:8642
+# The stand-ins: prices come from stubs/WebStandIn/prices.csv (symbol,price lines; edit it
+# freely, it is read for each request).
+. stubs/stand-ins.sh 8642 "$PWD/stubs/WebStandIn/prices.csv"
 cd "$(dirname "$project")/bin/Debug/net48"
 export MONO_IOMAP=all
 if [ "$1" = mobile ]; then

@@ -9,11 +9,8 @@ if [ -n "$need" ]; then
   $sudo apt-get update -q
   DEBIAN_FRONTEND=noninteractive $sudo apt-get install -y -q $need
 fi
-# The web stand-in answers the programs' requests as their HTTP proxy, with the tests' prices.
-dotnet build stubs/WebStandIn/WebStandIn.vbproj -nologo -v q
-mono stubs/WebStandIn/bin/Debug/net48/WebStandIn.exe 8643 "$PWD/tests/Shared/prices.csv" & web=$!
-trap 'kill $web' EXIT
-export http_proxy=http://127.0.0.1:8643
+# The stand-ins, with the tests' prices.
+. stubs/stand-ins.sh 8643 "$PWD/tests/Shared/prices.csv"
 passed=0; failed=0
 for project in tests/*/*.vbproj; do
   dotnet build "$project" -nologo -v q

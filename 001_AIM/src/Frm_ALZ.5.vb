@@ -17,7 +17,7 @@ Partial Public Class Frm_ALZ
     ''' columns. It saves the report as ANZRPT.htm in the application start-up folder and opens it.
     ''' Grid row 0 is the header, so data starts at row 1, and the last data row is Rows.Count - 1.
     ''' </summary>
-    Private Sub BTNRpt_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BTNRpt_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BTNRpt.Click
 
         ' With only the header row there is no row 1 to read. Every start figure below indexes row
         ' 1, so the report is skipped.
