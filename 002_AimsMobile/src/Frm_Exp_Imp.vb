@@ -210,7 +210,6 @@ Public Class Frm_Exp_Imp
 
                 New_DSet.Tables("Portfolio_Details").Rows.Add(row_V)
                 row_V = Nothing
-                i = DSet.Tables("Portfolio_Details").Rows.Count - 1
             End If
         Next
         'Export Portfolio Stop

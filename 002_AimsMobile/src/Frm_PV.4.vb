@@ -277,12 +277,12 @@ Partial Public Class Frm_PV
                 ' L_MRKT_ORDER as they stand after this call.
                 Get_Last_Graph_Values()
                 Tp4_Brok_Comi.Focus()
-                ' The comparisons are case-sensitive: only "Buy" subtracts and only "sell" adds.
+                ' The comparisons are case-sensitive: only "Buy" subtracts and only "Sell" adds.
                 ' Any other value leaves the cash unchanged. For example, with L_Cash 1000 and
-                ' L_MRKT_ORDER 250, Buy gives 750 and sell gives 1250.
+                ' L_MRKT_ORDER 250, Buy gives 750 and Sell gives 1250.
                 If L_Action = "Buy" Then
                     B4_Cash_InHand = L_Cash - L_MRKT_ORDER
-                ElseIf L_Action = "sell" Then
+                ElseIf L_Action = "Sell" Then
                     B4_Cash_InHand = L_Cash + L_MRKT_ORDER
                 Else
                     B4_Cash_InHand = L_Cash

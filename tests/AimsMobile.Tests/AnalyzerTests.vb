@@ -1,0 +1,28 @@
+''' <summary>FRM_Analyzer: AIM against buy-and-hold on a price history.</summary>
+Public Class AnalyzerTests
+
+    <Fact>
+    Public Sub SummarisesAimAgainstBuyAndHold()
+        ' Newest first, as the quote server writes it: closes 10, 8, 5, 6, 9, 12, 10 from January.
+        Dim file As String = Path.Combine(Path.GetTempPath(), "aims-history.csv")
+        IO.File.WriteAllLines(file, {"Date,Open,High,Low,Close,Volume,Adj Close",
+            "2007-07-02,0,0,0,10.00,0,0", "2007-06-01,0,0,0,12.00,0,0", "2007-05-01,0,0,0,9.00,0,0",
+            "2007-04-02,0,0,0,6.00,0,0", "2007-03-01,0,0,0,5.00,0,0", "2007-02-01,0,0,0,8.00,0,0",
+            "2007-01-02,0,0,0,10.00,0,0"})
+        Dim analyzer As New FRM_Analyzer()
+        analyzer.Show()
+        analyzer.Btn_Next.PerformClick()
+        analyzer.DataFile.Text = file
+        analyzer.Btn_Next.PerformClick()
+        analyzer.Init_Cash.Text = "10000"
+        analyzer.Btn_Next.PerformClick()
+        ' Bought 500 at 10, 75 at 8 and 427 at 5; sold 194 at 9 and 196 at 12 (see the AIM tests).
+        For Each line As String In {"Aim Total Bot : 7735.00", "Aim Total Sold  : 4098.00", "Shares Owned : 612",
+                                    "Aim's Profit (Loss) : 2483.00", "Simple Return : 25 %", "Aim Best Portfolio Value : 13707.00",
+                                    "Buy/Hold Investor @ : (2007-07-02) :: 10000.00", "Buy/Hold Simple Return : 0 %"}
+            Assert.Contains(line & vbCrLf, analyzer.SummaryBox.Text)
+        Next
+        analyzer.Dispose()
+        IO.File.Delete(file)
+    End Sub
+End Class
