@@ -13,12 +13,7 @@ Public Class AnalyzerTests
 
     <Fact>
     Public Sub AimAgainstBuyAndHoldAndItsReport()
-        ' Newest first, as the quote server writes it: closes 10, 8, 5, 6, 9, 12, 10 from January.
-        Dim file As String = Path.Combine(Path.GetTempPath(), "aim-history.csv")
-        IO.File.WriteAllLines(file, {"Date,Open,High,Low,Close,Volume,Adj Close",
-            "2007-07-02,0,0,0,10.00,0,0", "2007-06-01,0,0,0,12.00,0,0", "2007-05-01,0,0,0,9.00,0,0",
-            "2007-04-02,0,0,0,6.00,0,0", "2007-03-01,0,0,0,5.00,0,0", "2007-02-01,0,0,0,8.00,0,0",
-            "2007-01-02,0,0,0,10.00,0,0"})
+        Dim file As String = Ui.PriceHistory()
         Dim form As Frm_ALZ = Analyze(file)
         Dim grid As C1.Win.C1FlexGrid.C1FlexGrid = form.AnalyzerGrid
         Dim column As Func(Of Integer, String()) = Function(c) Enumerable.Range(1, grid.Rows.Count - 1).Select(Function(r) CDec(grid(r, c)).ToString("0.##")).ToArray()

@@ -3,12 +3,7 @@ Public Class AnalyzerTests
 
     <Fact>
     Public Sub SummarisesAimAgainstBuyAndHold()
-        ' Newest first, as the quote server writes it: closes 10, 8, 5, 6, 9, 12, 10 from January.
-        Dim file As String = Path.Combine(Path.GetTempPath(), "aims-history.csv")
-        IO.File.WriteAllLines(file, {"Date,Open,High,Low,Close,Volume,Adj Close",
-            "2007-07-02,0,0,0,10.00,0,0", "2007-06-01,0,0,0,12.00,0,0", "2007-05-01,0,0,0,9.00,0,0",
-            "2007-04-02,0,0,0,6.00,0,0", "2007-03-01,0,0,0,5.00,0,0", "2007-02-01,0,0,0,8.00,0,0",
-            "2007-01-02,0,0,0,10.00,0,0"})
+        Dim file As String = Ui.PriceHistory()
         Dim analyzer As New FRM_Analyzer()
         analyzer.Show()
         analyzer.Btn_Next.PerformClick()

@@ -60,6 +60,19 @@ Public Module Ui
         GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(target, {EventArgs.Empty})
     End Sub
 
+    ''' <summary>
+    ''' A price history in the quote server's layout, newest first: closes 10, 8, 5, 6, 9, 12
+    ''' and 10 at the start of each month from January 2007, so AIM buys, holds and sells.
+    ''' </summary>
+    Public Function PriceHistory() As String
+        Dim file As String = Path.Combine(Path.GetTempPath(), "aim-history.csv")
+        IO.File.WriteAllLines(file, {"Date,Open,High,Low,Close,Volume,Adj Close",
+            "2007-07-02,0,0,0,10.00,0,0", "2007-06-01,0,0,0,12.00,0,0", "2007-05-01,0,0,0,9.00,0,0",
+            "2007-04-02,0,0,0,6.00,0,0", "2007-03-01,0,0,0,5.00,0,0", "2007-02-01,0,0,0,8.00,0,0",
+            "2007-01-02,0,0,0,10.00,0,0"})
+        Return file
+    End Function
+
     Public Function DataFile(ByVal name As String) As String
         Return Path.Combine(Application.StartupPath, "Data", name)
     End Function
