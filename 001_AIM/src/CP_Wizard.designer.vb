@@ -772,6 +772,7 @@ Partial Class CP_Wizard
         Me.CPGrid.LinkColor = System.Drawing.Color.FromArgb(CType(180, Byte), CType(208, Byte), CType(248, Byte))
         Me.CPGrid.Location = New System.Drawing.Point(248, 48)
         Me.CPGrid.Name = "CPGrid"
+        Me.CPGrid.ReadOnly = True
         Me.CPGrid.SelectionBackColor = System.Drawing.Color.FromArgb(CType(185, Byte), CType(220, Byte), CType(249, Byte))
         Me.CPGrid.SelectionForeColor = System.Drawing.Color.Black
         Me.CPGrid.Size = New System.Drawing.Size(184, 160)

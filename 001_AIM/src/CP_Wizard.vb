@@ -350,9 +350,6 @@ Public Class CP_Wizard
         'Start The Grid
         CPGrid.RowHeadersVisible = False
         CPGrid.DataSource = CPGridTbl
-        ' Made read-only once bound: Mono's DataGrid, read-only while an empty table is bound,
-        ' loses the first row added to it.
-        CPGrid.ReadOnly = True
     End Sub
 
     Private Sub Add_Symbol_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Add_Symbol.Click
