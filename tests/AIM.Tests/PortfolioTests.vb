@@ -29,12 +29,17 @@ Public Class PortfolioTests
         Return Ui.ReadData(file).Tables(table).Select("PORTFOLIO_ID = " & id).Last()
     End Function
 
-    ''' <summary>The demo data and portfolio 2, "Growth": MSFT at 20 and IBM at 10, ready to finish.</summary>
-    Friend Shared Function Growth() As CP_Wizard
+    ''' <summary>The Data folder as MainFrm writes it on a first start: the demo portfolio alone.</summary>
+    Friend Shared Sub DemoData()
         Ui.FreshData()
         Dim main As New MainFrm()
         main.Show()
         main.Dispose()
+    End Sub
+
+    ''' <summary>The demo data and portfolio 2, "Growth": MSFT at 20 and IBM at 10, ready to finish.</summary>
+    Friend Shared Function Growth() As CP_Wizard
+        DemoData()
         Return CreatePortfolio("Growth", Sub(w)
                                              TypeIn(w, "MSFT", "20")
                                              TypeIn(w, "IBM", "10")
@@ -64,9 +69,7 @@ Public Class PortfolioTests
 
     <Fact>
     Public Sub CreateWithImportedSecurities()
-        Ui.FreshData()
-        Dim main As New MainFrm()
-        main.Show()
+        DemoData()
         Dim csv As String = Path.GetTempFileName()
         File.WriteAllLines(csv, {"MSFT,27.50", "", "IBM,96.25"})
         Dim opened As New List(Of String)
@@ -86,7 +89,6 @@ Public Class PortfolioTests
         Assert.Equal("123.75", Row("USR_P_Data.xml", "Portfolio", 2)("Portfolio_STK_Rate"))
         Assert.True(File.Exists(Ui.DataFile("P2G_Data.xml")))
         File.Delete(csv)
-        main.Dispose()
     End Sub
 
     <Fact>
@@ -155,10 +157,7 @@ Public Class PortfolioTests
 
     <Fact>
     Public Sub ReportSumsTheDemoPortfolio()
-        Ui.FreshData()
-        Dim main As New MainFrm()
-        main.Show()
-        main.Dispose()
+        DemoData()
         Dim report As New FRM_P_Trans_Det()
         report.Show()
         ' Mono 6.8 hands no document to xdg-open: Process.Start refuses the written report.

@@ -30,13 +30,7 @@ Public Class UpdateTests
 
     <Fact>
     Public Sub AFallBuysAndARiseSells()
-        Ui.FreshData()
-        Dim main As New MainFrm()
-        main.Show()
-        PortfolioTests.CreatePortfolio("Growth", Sub(w)
-                                                     PortfolioTests.TypeIn(w, "MSFT", "20")
-                                                     PortfolioTests.TypeIn(w, "IBM", "10")
-                                                 End Sub).Btn_Next.PerformClick()
+        PortfolioTests.Growth().Btn_Next.PerformClick()
         Dim columns As String() = {"SN", "TRANS_ID", "TRANS_RATE", "STK_VALUE", "SAFE", "BUY_SELL_HOLD", "ADVICE", "MRKT_ORDER",
                                    "SHR_BOT", "SHR_SOLD", "SHR_OWNED", "CASH", "PORTFOLIO_CONTROL", "PORTFOLIO_VALUE"}
         ' 166 units at 25 are 4150, 830 under the control of 4980: buy 830 less the 415 safe.
@@ -49,6 +43,5 @@ Public Class UpdateTests
                      Last("P2G_Data.xml", "PORTFOLIO_GRAPH", columns))
         Assert.Equal({"2", "40"}, Last("P2GT_Data.xml", "PORTFOLIO_TRANS", "TRANS_ID", "TRANS_RATE"))
         Assert.Equal({"2", "IBM", "15"}, Last("P2GT_Data.xml", "PORTFOLIO_TRANS_DETAIL", "TRANS_ID", "SYMBOL_NAME", "SYMBOL_RATE"))
-        main.Dispose()
     End Sub
 End Class
