@@ -9,11 +9,12 @@ if [ -n "$need" ]; then
   $sudo apt-get update -q
   DEBIAN_FRONTEND=noninteractive $sudo apt-get install -y -q $need
 fi
+# Every project is restored and built before the stand-ins start: NuGet goes through http_proxy too.
+for project in tests/*/*.vbproj; do dotnet build "$project" -nologo -v q; done
 # The stand-ins, with the tests' prices.
 . stubs/stand-ins.sh 8643 "$PWD/tests/Shared/prices.csv"
 passed=0; failed=0
 for project in tests/*/*.vbproj; do
-  dotnet build "$project" -nologo -v q
   name=$(basename "$project" .vbproj)
   out="$(dirname "$project")/bin/Debug/net48"
   log=$(mktemp)
