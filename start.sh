@@ -18,7 +18,10 @@ export MONO_IOMAP=all
 if [ "$1" = mobile ]; then
   export DISPLAY=${MOBILE_DISPLAY:-:77}
   Xvfb "$DISPLAY" -screen 0 240x320x24 -nolisten tcp & screen=$!
-  trap 'kill $web $screen' EXIT
+  sleep 1
+  # As the device shell does, the window manager gives each (Maximized) form the whole screen.
+  matchbox-window-manager -use_titlebar no & shell=$!
+  trap 'kill $web $shell $screen' EXIT
   sleep 1
   mono "$exe"
 elif [ -n "$DISPLAY" ]; then mono "$exe"; else xvfb-run -a -s "-screen 0 1024x768x24" mono "$exe"; fi
