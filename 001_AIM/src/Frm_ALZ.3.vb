@@ -167,7 +167,7 @@ Partial Public Class Frm_ALZ
         End If
     End Sub
     Private Sub BTN_Close_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BTN_Close.Click
-        Me.Dispose(True)
+        ' Closed only: MainFrm disposes it after ShowDialog; disposed in its own modal loop, Mono leaves MainFrm deaf to the pointer.
         Me.Close()
     End Sub
 
