@@ -1271,7 +1271,7 @@ Partial Class CP_Wizard
         '
         Me.OpnFileDlgImp.AddExtension = False
         Me.OpnFileDlgImp.DefaultExt = "csv"
-        Me.OpnFileDlgImp.Filter = """CSV files (*.csv)|*.csv|Text files (*.txt)|*.txt"""
+        Me.OpnFileDlgImp.Filter = "CSV files (*.csv)|*.csv|Text files (*.txt)|*.txt"
         Me.OpnFileDlgImp.InitialDirectory = "C:\"
         Me.OpnFileDlgImp.ReadOnlyChecked = True
         Me.OpnFileDlgImp.RestoreDirectory = True

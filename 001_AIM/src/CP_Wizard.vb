@@ -53,12 +53,13 @@ Public Class CP_Wizard
                 Case 2
                     If TP2_Validate() = False Then
                         VFlg = False
-                    Else
-                        SecurityNote()
                     End If
                 Case 3
+                    ' The note is refreshed here, once the cash has passed its check.
                     If TP3_Validate() = False Then
                         VFlg = False
+                    Else
+                        SecurityNote()
                     End If
                 Case 4
                     If TP4_Validate() = False Then
@@ -191,6 +192,7 @@ Public Class CP_Wizard
             Dim _SymRate As New Frm_SymRate
             _SymRate.ShowDialog()
             TB4_SecSR1.Text = MainFrm.IRate
+            _SymRate.Dispose()
             _SymRate = Nothing
             MainFrm.CFrm_IRate = False
             TB4_SecSR1.Focus()
@@ -686,7 +688,13 @@ Public Class CP_Wizard
             End If
             ' File.Copy does not overwrite, so the earlier delete is what lets repeated imports
             ' reuse the same temp name.
-            File.Copy(DataFile.Text, VTmpFile)
+            Try
+                File.Copy(DataFile.Text, VTmpFile)
+            Catch ex As Exception
+                Common_Func.DisplayMessage("Kindly browse the data file, Error as : " & ex.Message, 2)
+                TP4ToTSec.Text = "Total Securities : " & CPGridTbl.Rows.Count()
+                Exit Sub
+            End Try
             'Flush Grid
             CPGridTbl.Clear()
             If CPFileReading(VTmpFile) Then

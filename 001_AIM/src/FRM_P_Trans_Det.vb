@@ -43,7 +43,7 @@ Public Class FRM_P_Trans_Det
         FileText = "<!DOCTYPE html PUBLIC ""-//W3C//DTD XHTML 1.0 Transitional//EN"" ""http://www.w3.org/TR/xhtml1/DTD/xhtml1-transitional.dtd"">" _
         + "<html xmlns=""http://www.w3.org/1999/xhtml"">" _
         + "<head>" _
-        + "<meta http-equiv=""Content-Type"" content=""text/html; charset=iso-8859-1"" />" _
+        + "<meta http-equiv=""Content-Type"" content=""text/html; charset=utf-8"" />" _
         + "<title>Aimotionless Investment Manager" _
         + "</title><style type=""text/css""><!--" _
         + "body,td,th {" _

@@ -339,7 +339,7 @@ Partial Class Frm_ALZ
         '
         'OpenFileDialog1
         '
-        Me.OpenFileDialog1.Filter = """CSV files (*.csv)|*.csv|All files (*.*)|*.*"""
+        Me.OpenFileDialog1.Filter = "CSV files (*.csv)|*.csv|All files (*.*)|*.*"
         Me.OpenFileDialog1.InitialDirectory = "C:\"
         Me.OpenFileDialog1.Title = "Select Historical Data File "
         '

@@ -115,6 +115,7 @@ Partial Public Class Frm_ALZ
     Private Sub RD1_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles RD1.GotFocus
         Lbl_Help.Text = "Conservative Mode: Initial Investment will be divided on 50% bases in reserve cash and stock cash."
         Lbl_Help.Visible = True
+        Lbl_Import.Visible = False
     End Sub
 
     Private Sub RD1_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles RD1.LostFocus
@@ -283,10 +284,10 @@ Partial Public Class Frm_ALZ
             ' The first line is a header and is discarded.
             ContRecord = strmRdr.ReadLine
             Do
-                j = j + 1
                 ContRecord = strmRdr.ReadLine
-                ' An empty line compares equal to Nothing here and is not stored.
+                ' An empty line compares equal to Nothing here and is neither stored nor counted.
                 If ContRecord <> Nothing Then
+                    j = j + 1
                     ReDim Preserve SpRecord_Next(j - 1)
                     SpRecord_Next(j - 1) = ContRecord
                 End If

@@ -91,7 +91,7 @@ Partial Public Class Frm_ALZ
             ' When buying is checked, an order larger than the cash becomes "R.CSH Less". Because
             ' that is no longer "Buy", the purchase step below buys nothing.
             If Buy_Chk.Checked = True And MyNVL(AnalyzerGrid(R, 12).ToString) > 0 And AnalyzerGrid(R, 10).ToString = "Buy" Then
-                If CInt(AnalyzerGrid(R, 12).ToString) > CInt(AnalyzerGrid(R, 8).ToString) Then
+                If CDbl(AnalyzerGrid(R, 12).ToString) > CDbl(AnalyzerGrid(R, 8).ToString) Then
                     'This Means that for next Move, Residual Cash is rather Very High (Based on 'Past Order' Only).
                     AnalyzerGrid(R, 13) = MyNVL(AnalyzerGrid(R, 11).ToString)
                     AnalyzerGrid(R, 12) = 0
@@ -135,7 +135,7 @@ Partial Public Class Frm_ALZ
             ' Column 15 is the whole number of shares the initial cash bought at the first row's
             ' price, valued at today's price. For example, 1000 / 20 = 50 shares, and at 22 that
             ' is 1100.00.
-            AnalyzerGrid(R, 15) = Math.Round(Math.Round(ToDecimal(IntCash.Text) / ToDecimal(MyNVL(AnalyzerGrid(1, 2).ToString)), 0) * MyNVL(AnalyzerGrid(R, 2).ToString), 2)
+            AnalyzerGrid(R, 15) = Math.Round(Math.Floor(ToDecimal(IntCash.Text) / ToDecimal(MyNVL(AnalyzerGrid(1, 2).ToString))) * MyNVL(AnalyzerGrid(R, 2).ToString), 2)
             'Both',Shares to Be Purchased' and'Shares to be Sold' are considered in their respective section.
             '=====================================================
             'Total of "Shares to be Purchased" i.e:- 'Total Investment For Shares'

@@ -53,8 +53,8 @@ Partial Public Class Frm_ALZ
 
         Lbl9.Text = "Shares Owned : " & AnalyzerGrid.Item(AnalyzerGrid.Rows.Count - 1, 5).ToString
         ' IntCash must hold a number here, since this converts it directly. Whole shares at the
-        ' start price: 10,000 / 37 = 270.27, shown as 270.
-        Lbl10.Text = "Buy/Hold Shares Owned : " & Math.Round(Convert.ToDecimal(IntCash.Text) / Convert.ToDecimal(MyNVL(AnalyzerGrid.Item(1, 2).ToString)), 0)
+        ' start price: 10,000 / 36 = 277.78, shown as 277.
+        Lbl10.Text = "Buy/Hold Shares Owned : " & Math.Floor(Convert.ToDecimal(IntCash.Text) / Convert.ToDecimal(MyNVL(AnalyzerGrid.Item(1, 2).ToString)))
 
         Dim bandRet As Decimal = 0
         ' The percent is taken on initial cash alone, rounded to whole: a gain of 500 on 10,000
@@ -62,18 +62,18 @@ Partial Public Class Frm_ALZ
         bandRet = Math.Round(((MyNVL(AnalyzerGrid.Item(AnalyzerGrid.Rows.Count - 1, 14).ToString) - (MyNVL(IntCash.Text) + MyNVL(CStr(TMIC)))) / (MyNVL(IntCash.Text) / 100)), 0)
         If bandRet < 0 Then
             Lbl11.Text = "(" & Convert.ToString(bandRet * -1) & ") %"
-            ' This divides the whole-number percent by the DateDiff month count, which counts
-            ' month boundaries crossed: 24 over 12 months gives 2.00. Zero months shows (0.00)
-            ' rather than dividing.
+            ' This spreads the whole-number percent over a year by the DateDiff month count, which
+            ' counts month boundaries crossed: 24 over 12 months gives 24.00. Zero months shows
+            ' (0.00) rather than dividing.
             If DateDiff(DateInterval.Month, Convert.ToDateTime(AnalyzerGrid.Item(1, 1).ToString), Convert.ToDateTime(AnalyzerGrid.Item(AnalyzerGrid.Rows.Count - 1, 1).ToString)) > 0 Then
-                Lbl13.Text = "Annualized Return : (" & CStr(Math.Round(bandRet / DateDiff(DateInterval.Month, Convert.ToDateTime(AnalyzerGrid.Item(1, 1).ToString), Convert.ToDateTime(AnalyzerGrid.Item(AnalyzerGrid.Rows.Count - 1, 1).ToString)), 2) * -1) & ") %"
+                Lbl13.Text = "Annualized Return : (" & CStr(Math.Round(bandRet * 12 / DateDiff(DateInterval.Month, Convert.ToDateTime(AnalyzerGrid.Item(1, 1).ToString), Convert.ToDateTime(AnalyzerGrid.Item(AnalyzerGrid.Rows.Count - 1, 1).ToString)), 2) * -1) & ") %"
             Else
                 Lbl13.Text = "Annualized Return : (0.00) %"
             End If
         Else
             Lbl11.Text = Convert.ToString(bandRet) & " %"
             If DateDiff(DateInterval.Month, Convert.ToDateTime(AnalyzerGrid.Item(1, 1).ToString), Convert.ToDateTime(AnalyzerGrid.Item(AnalyzerGrid.Rows.Count - 1, 1).ToString)) > 0 Then
-                Lbl13.Text = "Annualized Return : " & CStr(Math.Round(bandRet / DateDiff(DateInterval.Month, Convert.ToDateTime(AnalyzerGrid.Item(1, 1).ToString), Convert.ToDateTime(AnalyzerGrid.Item(AnalyzerGrid.Rows.Count - 1, 1).ToString)), 2)) & " %"
+                Lbl13.Text = "Annualized Return : " & CStr(Math.Round(bandRet * 12 / DateDiff(DateInterval.Month, Convert.ToDateTime(AnalyzerGrid.Item(1, 1).ToString), Convert.ToDateTime(AnalyzerGrid.Item(AnalyzerGrid.Rows.Count - 1, 1).ToString)), 2)) & " %"
             Else
                 Lbl13.Text = "Annualized Return : (0.00) %"
             End If
@@ -84,14 +84,14 @@ Partial Public Class Frm_ALZ
         If bandRet < 0 Then
             Lbl12.Text = "(" & Convert.ToString(bandRet * -1) & ") %"
             If DateDiff(DateInterval.Month, Convert.ToDateTime(AnalyzerGrid.Item(1, 1).ToString), Convert.ToDateTime(AnalyzerGrid.Item(AnalyzerGrid.Rows.Count - 1, 1).ToString)) > 0 Then
-                Lbl14.Text = "Buy/Hold Annualized Return : (" & CStr(Math.Round(bandRet / DateDiff(DateInterval.Month, Convert.ToDateTime(AnalyzerGrid.Item(1, 1).ToString), Convert.ToDateTime(AnalyzerGrid.Item(AnalyzerGrid.Rows.Count - 1, 1).ToString)), 2) * -1) & ") %"
+                Lbl14.Text = "Buy/Hold Annualized Return : (" & CStr(Math.Round(bandRet * 12 / DateDiff(DateInterval.Month, Convert.ToDateTime(AnalyzerGrid.Item(1, 1).ToString), Convert.ToDateTime(AnalyzerGrid.Item(AnalyzerGrid.Rows.Count - 1, 1).ToString)), 2) * -1) & ") %"
             Else
                 Lbl14.Text = "Buy/Hold Annualized Return : (0.00) %"
             End If
         Else
             Lbl12.Text = Convert.ToString(bandRet) & " %"
             If DateDiff(DateInterval.Month, Convert.ToDateTime(AnalyzerGrid.Item(1, 1).ToString), Convert.ToDateTime(AnalyzerGrid.Item(AnalyzerGrid.Rows.Count - 1, 1).ToString)) > 0 Then
-                Lbl14.Text = "Buy/Hold Annualized Return : " & CStr(Math.Round(bandRet / DateDiff(DateInterval.Month, Convert.ToDateTime(AnalyzerGrid.Item(1, 1).ToString), Convert.ToDateTime(AnalyzerGrid.Item(AnalyzerGrid.Rows.Count - 1, 1).ToString)), 2)) & " %"
+                Lbl14.Text = "Buy/Hold Annualized Return : " & CStr(Math.Round(bandRet * 12 / DateDiff(DateInterval.Month, Convert.ToDateTime(AnalyzerGrid.Item(1, 1).ToString), Convert.ToDateTime(AnalyzerGrid.Item(AnalyzerGrid.Rows.Count - 1, 1).ToString)), 2)) & " %"
             Else
                 Lbl14.Text = "Buy/Hold Annualized Return : (0.00) %"
             End If

@@ -19,7 +19,7 @@ Public Class Frm_ExpImp
                 Common_Func.DisplayMessage("Portfolio Not Found. Kindly create your portfolio.", 2)
                 Exp_Tab.SelectedIndex = 2
             ElseIf Exp_Tab.SelectedIndex <= 4 And Btn_Next.Text = "&Next" Then
-                If Exp_Tab.SelectedIndex = 3 And RD1.Checked = True And Trim(DataFile.Text).Length = 0 Then
+                If Exp_Tab.SelectedIndex = 3 And Trim(DataFile.Text).Length = 0 Then
                     Common_Func.DisplayMessage("Invalid / Missing Data File [Exported.Xml]", 2)
                 Else
                     Exp_Tab.SelectedIndex = Exp_Tab.SelectedIndex + 1
@@ -192,6 +192,10 @@ Public Class Frm_ExpImp
         new_Portfolio_ID = CInt(DSet.Tables("Portfolio").Rows(DSet.Tables("Portfolio").Rows.Count - 1).Item("Portfolio_ID").ToString) + 1
 
         New_DSet.ReadXml(Trim(DataFile.Text))
+        ' A table without rows is not written to the exported file, so it is added back empty.
+        For Each TName As String In New String() {"Portfolio_Details", "PORTFOLIO_GRAPH", "PORTFOLIO_TRANS", "PORTFOLIO_TRANS_DETAIL"}
+            If New_DSet.Tables(TName) Is Nothing Then New_DSet.Tables.Add(TName)
+        Next
         For i = 0 To New_DSet.Tables("Portfolio").Rows.Count - 1
             ' Every imported row gets the same new ID, and the matching loops below rewrite the
             ' child tables to that ID. Do_save then reads newID back from the last Portfolio row.

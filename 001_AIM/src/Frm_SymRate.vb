@@ -30,7 +30,7 @@ Public Class Frm_SymRate
                 Application.DoEvents()
                 InputStatus(1)
                 ' download the rate from the internet
-                BGW.RunWorkerAsync()
+                BGW.RunWorkerAsync(Trim(Me.Symbol_ID.Text))
             End If
         End If
     End Sub
@@ -99,9 +99,8 @@ Public Class Frm_SymRate
 
     Private Function Is_Ticker_Found() As Boolean
         Dim bol_found As Boolean = True
-        ' Only this phrase marks a miss; any other page, including the "Error" text set by DoWork,
-        ' counts as found.
-        If InStr(1, HtmlContent, "Invalid Ticker Symbol", vbTextCompare) <> 0 Then
+        ' This phrase, or the "Error" text set by DoWork when the download fails, marks a miss.
+        If InStr(1, HtmlContent, "Invalid Ticker Symbol", vbTextCompare) <> 0 Or HtmlContent = "Error" Then
             bol_found = False
         End If
         Return bol_found
@@ -115,9 +114,12 @@ Public Class Frm_SymRate
             ' the length of "<big><b>". For example, "<big><b>23.45</b></big>" gives "23.45".
             index_start = InStr(1, HtmlContent, "<big><b>", vbTextCompare)
             index_end = InStr(index_start + 8, HtmlContent, "</b></big>", vbTextCompare)
-            ' This overwrites HtmlContent with the extracted number text.
-            HtmlContent = Mid(HtmlContent, index_start + 8, index_end - index_start - 8)
-            Sym_Rate = Convert.ToDouble(HtmlContent)
+            ' This overwrites HtmlContent with the extracted number text. A page without the tags
+            ' leaves the rate at 0. The page writes the rate with a dot, whatever the culture.
+            If index_start <> 0 And index_end <> 0 Then
+                HtmlContent = Mid(HtmlContent, index_start + 8, index_end - index_start - 8)
+                Sym_Rate = Convert.ToDouble(HtmlContent, Globalization.CultureInfo.InvariantCulture)
+            End If
         End If
         Return Sym_Rate
     End Function
@@ -166,11 +168,12 @@ Public Class Frm_SymRate
     Private Sub BGW_DoWork(ByVal sender As System.Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles BGW.DoWork
         Try
             Dim QuoteUri As Uri
-            ' Multi mode passes the whole comma-separated list to the multi-quote page.
+            ' Multi mode passes the whole comma-separated list to the multi-quote page. The symbol
+            ' text comes in as the argument, read on the UI thread.
             If Not MainFrm.IsMultiRate Then
-                QuoteUri = New Uri("http://finance.yahoo.com/q?s=" & Trim(Me.Symbol_ID.Text))
+                QuoteUri = New Uri("http://finance.yahoo.com/q?s=" & e.Argument)
             Else
-                QuoteUri = New Uri("http://finance.yahoo.com/q/cq?d=v1&s=" & Trim(Me.Symbol_ID.Text))
+                QuoteUri = New Uri("http://finance.yahoo.com/q/cq?d=v1&s=" & e.Argument)
             End If
             Dim webReq As HttpWebRequest = CType(WebRequest.Create(QuoteUri), HttpWebRequest)
             Dim response As HttpWebResponse = CType(webReq.GetResponse(), HttpWebResponse)
@@ -178,9 +181,11 @@ Public Class Frm_SymRate
             Dim chs As Encoding = Encoding.GetEncoding(1252)
             Dim sr As New System.IO.StreamReader(response.GetResponseStream(), chs)
             HtmlContent = sr.ReadToEnd()
+            sr.Close()
+            response.Close()
             Console.Write(HtmlContent)
         Catch ex As Exception
-            ' Every failure, including network errors, ends up as this marker text.
+            ' Every failure, including network errors, ends up as this marker text, read as a miss.
             HtmlContent = "Error"
         End Try
     End Sub

@@ -319,7 +319,7 @@ Partial Public Class PT_Wizard
         L_BNK_Intrest = Convert.ToDecimal(ass_ds.Tables("PORTFOLIO_GRAPH").Rows(ass_ds.Tables("PORTFOLIO_GRAPH").Rows.Count - 1).Item("BANK_INTREST"))
         L_Commision = Convert.ToDecimal(ass_ds.Tables("PORTFOLIO_GRAPH").Rows(ass_ds.Tables("PORTFOLIO_GRAPH").Rows.Count - 1).Item("COMMISION"))
         L_BH_Investor = Convert.ToDecimal(ass_ds.Tables("PORTFOLIO_GRAPH").Rows(ass_ds.Tables("PORTFOLIO_GRAPH").Rows.Count - 1).Item("LSI_PORTFOLIO_VALUE"))
-        L_Cash_With = Convert.ToDecimal(ass_ds.Tables("PORTFOLIO_GRAPH").Rows(ass_ds.Tables("PORTFOLIO_GRAPH").Rows.Count - 1).Item("LSI_PORTFOLIO_VALUE"))
+        L_Cash_With = Convert.ToDecimal(ass_ds.Tables("PORTFOLIO_GRAPH").Rows(ass_ds.Tables("PORTFOLIO_GRAPH").Rows.Count - 1).Item("PORTFOLIO_Cash_Withdraw"))
 
         ass_ds.Clear()
         ass_ds = Nothing

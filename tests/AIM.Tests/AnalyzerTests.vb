@@ -1,12 +1,12 @@
 ''' <summary>Frm_ALZ: AIM against buy-and-hold on a price history, and its report.</summary>
 Public Class AnalyzerTests
 
-    Private Shared Function Analyze(ByVal file As String) As Frm_ALZ
+    Private Shared Function Analyze(ByVal file As String, Optional ByVal cash As String = "10000") As Frm_ALZ
         Dim form As New Frm_ALZ()
         form.Show()
         form.Symbol.Text = "RLM"
         form.DataFile.Text = file
-        form.IntCash.Text = "10000"
+        form.IntCash.Text = cash
         form.BTN_New.PerformClick()
         Return form
     End Function
@@ -33,6 +33,31 @@ Public Class AnalyzerTests
         Dim html As String = IO.File.ReadAllText(Path.Combine(Application.StartupPath, "ANZRPT.htm"))
         Assert.Contains("13707.00 on  (S/N: 6) ", html)
         Assert.Contains("12000 on  (S/N :6) ", html)
+        form.Dispose()
+        IO.File.Delete(file)
+    End Sub
+
+    <Fact>
+    Public Sub BlankLinesAndWholeBuyAndHoldSharesOnOtherCash()
+        ' Closes 9, 10 and 12 over six months, a blank line between them; 5000 buys 555 shares.
+        Dim file As String = Path.Combine(Path.GetTempPath(), "aim-blank.csv")
+        IO.File.WriteAllLines(file, {"Date,Open,High,Low,Close,Volume,Adj Close", "2007-07-02,0,0,0,12.00,0,0", "",
+                                     "2007-04-02,0,0,0,10.00,0,0", "2007-01-02,0,0,0,9.00,0,0"})
+        Dim form As Frm_ALZ = Nothing
+        Assert.Empty(Ui.Dialogs(Sub() form = Analyze(file, "5000")))
+        Dim grid As C1.Win.C1FlexGrid.C1FlexGrid = form.AnalyzerGrid
+        Assert.Equal({"4995", "5550", "6660"}, Enumerable.Range(1, grid.Rows.Count - 1).Select(Function(r) CDec(grid(r, 15)).ToString("0.##")))
+        Assert.Equal("Buy/Hold Shares Owned : 555", form.Lbl10.Text)
+        ' 1660 gained on 5000 is 33 % in six months, 66 % a year; AIM's 831 is 17 %, 34 % a year.
+        Assert.Equal({"1660.00", "33 %", "Buy/Hold Annualized Return : 66 %"}, {form.Lbl8.Text, form.Lbl12.Text, form.Lbl14.Text})
+        Assert.Equal("Annualized Return : 34 %", form.Lbl13.Text)
+        Ui.Dialogs(Sub() form.BTNRpt.PerformClick())
+        Dim html As String = IO.File.ReadAllText(Path.Combine(Application.StartupPath, "ANZRPT.htm"))
+        ' Three records; compounded over 181 days, 5000 to 5831 is 36.35 % a year and 4995 to 6660 is 78.63 %.
+        Dim cell As String = "</td><td bordercolor='#EFEFEF'>"
+        Assert.Contains("Records Processed" & cell & "3" & cell & "3<", html)
+        Assert.Contains("Shares owned at end period" & cell & "236" & cell & "555<", html)
+        Assert.Contains("Annual Return %</strong>" & cell & "<strong>36.35 %</strong>" & cell & "<strong>78.63 %<", html)
         form.Dispose()
         IO.File.Delete(file)
     End Sub

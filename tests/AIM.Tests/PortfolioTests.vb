@@ -80,6 +80,9 @@ Public Class PortfolioTests
                                                                                 opened.Add(f.GetType().Name)
                                                                                 f.Close()
                                                                             End Sub)
+                                                                 w.DataFile.Text = csv & ".gone"
+                                                                 Assert.Equal({"Kindly browse the data file, Error as : Could not find file """ & csv & ".gone"""},
+                                                                              Ui.Dialogs(Sub() w.Imp_Symbol.PerformClick()))
                                                                  w.DataFile.Text = csv
                                                                  w.Imp_Symbol.PerformClick()
                                                              End Sub)
@@ -117,7 +120,8 @@ Public Class PortfolioTests
         Assert.Equal({"Income", "None"}, {portfolio("Portfolio_Name"), portfolio("Portfolio_Description")})
     End Sub
 
-    Private Shared Sub ExportImport(ByVal import As Boolean, ByVal file As String)
+    ''' <summary>Takes Frm_ExpImp through its file page with the given file.</summary>
+    Private Shared Function ToFile(ByVal import As Boolean, ByVal file As String) As Frm_ExpImp
         Dim wizard As New Frm_ExpImp()
         wizard.Show()
         wizard.Btn_Next.PerformClick()
@@ -126,6 +130,11 @@ Public Class PortfolioTests
         If Not import Then wizard.Btn_Next.PerformClick()
         wizard.DataFile.Text = file
         wizard.Btn_Next.PerformClick()
+        Return wizard
+    End Function
+
+    Private Shared Sub ExportImport(ByVal import As Boolean, ByVal file As String)
+        Dim wizard As Frm_ExpImp = ToFile(import, file)
         Assert.Equal("&Finish", wizard.Btn_Next.Text)
         wizard.Btn_Next.PerformClick()
     End Sub
@@ -139,6 +148,10 @@ Public Class PortfolioTests
     <Fact>
     Public Sub ExportedPortfolioImportsUnderTheNextID()
         Growth().Btn_Next.PerformClick()
+        Dim wizard As Frm_ExpImp = Nothing
+        Assert.Equal({"Invalid / Missing Data File [Exported.Xml]"}, Ui.Dialogs(Sub() wizard = ToFile(False, "")))
+        Assert.Equal(3, wizard.Exp_Tab.SelectedIndex)
+        wizard.Dispose()
         Dim file As String = Path.Combine(Path.GetTempPath(), "aim-export.xml")
         ExportImport(False, file)
         ExportImport(True, file)
@@ -152,6 +165,16 @@ Public Class PortfolioTests
                 Assert.All(imported.Tables(table.TableName).Rows.Cast(Of DataRow)(), Sub(r) Assert.Equal("3", r("PORTFOLIO_ID")))
             Next
         Next
+        ' A portfolio without trades or securities leaves those tables out of its exported file.
+        Dim bare As DataSet = New DataSet()
+        bare.ReadXml(file)
+        For Each name As String In {"Portfolio_Details", "PORTFOLIO_TRANS", "PORTFOLIO_TRANS_DETAIL"}
+            bare.Tables.Remove(name)
+        Next
+        bare.WriteXml(file)
+        ExportImport(True, file)
+        Assert.Equal("EXP/IMP-Growth", Row("USR_P_Data.xml", "Portfolio", 4)("Portfolio_Name"))
+        Assert.Equal(1, Ui.ReadData("P4G_Data.xml").Tables("PORTFOLIO_GRAPH").Rows.Count)
         IO.File.Delete(file)
     End Sub
 

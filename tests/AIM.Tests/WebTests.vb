@@ -58,5 +58,34 @@ Public Class WebTests
         Assert.Equal("0.00", MainFrm.IRate)
         form.Dispose()
         MainFrm.IsMultiRate = False
+        ' The page's dot is read as the decimal point where the culture writes a comma.
+        Dim culture As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("de-DE")
+        Try
+            form = Fetch("MSFT", False)
+            Assert.Equal("27,5", MainFrm.IRate)
+            form.Dispose()
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = culture
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub AFailedDownloadShowsTheErrorMark()
+        ' A proxy that refuses every connection, as when the network is down.
+        Dim closed As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
+        closed.Start()
+        Dim port As Integer = CType(closed.LocalEndpoint, Net.IPEndPoint).Port
+        closed.Stop()
+        Dim proxy As Net.IWebProxy = Net.WebRequest.DefaultWebProxy
+        Net.WebRequest.DefaultWebProxy = New Net.WebProxy("127.0.0.1", port)
+        Try
+            Dim form As Frm_SymRate = Fetch("MSFT", False)
+            Assert.True(form.Err.Visible)
+            Assert.Equal("0.00", MainFrm.IRate)
+            form.Dispose()
+        Finally
+            Net.WebRequest.DefaultWebProxy = proxy
+        End Try
     End Sub
 End Class
