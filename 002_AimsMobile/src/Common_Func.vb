@@ -10,8 +10,8 @@ Module Common_Func
     Public Function MyRound(ByVal DecVal As Decimal) As Decimal
         DecVal = Math.Round((DecVal), 2)
 
-        'If .5 or higher, round up to next whole number. 
-        If InStr(Convert.ToString(DecVal), ".5") = Convert.ToString(DecVal).Length - 1 And InStr(Convert.ToString(DecVal), ".5") <> 0 Then
+        'If .5 or higher, round up to next whole number. A trailing zero ("2.50") is not counted.
+        If InStr(Convert.ToString(DecVal), ".5") = Convert.ToString(DecVal).TrimEnd("0"c).Length - 1 And InStr(Convert.ToString(DecVal), ".5") <> 0 Then
             ' Appending "1" turns e.g. "2.5" into 2.51 so the next round gives 3; Math.Round alone
             ' rounds halves to even, giving 2.
             DecVal = Math.Round(Convert.ToDecimal(Convert.ToString(DecVal) & "1"), 0)
@@ -38,8 +38,8 @@ Module Common_Func
         End If
 
         blank = Math.Round(blank, 2)
-        'If .5 or higher, round up to next whole number. 
-        If InStr(Convert.ToString(blank), ".5") = Convert.ToString(blank).Length - 1 And InStr(Convert.ToString(blank), ".5") <> 0 Then
+        'If .5 or higher, round up to next whole number. A trailing zero ("2.50") is not counted.
+        If InStr(Convert.ToString(blank), ".5") = Convert.ToString(blank).TrimEnd("0"c).Length - 1 And InStr(Convert.ToString(blank), ".5") <> 0 Then
             blank = Math.Round(Convert.ToDecimal(Convert.ToString(blank) & "1"), 0)
         End If
         blank = Math.Round(blank, 0)

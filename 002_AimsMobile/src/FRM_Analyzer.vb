@@ -356,7 +356,7 @@ Public Class FRM_Analyzer
             End If
             ' The buy-and-hold share count comes from Init_Cash and row 1's price, valued at this
             ' row's price.
-            Me.AnalyzerGrid(RowNo, 15) = Math.Round((Math.Round(Convert.ToDecimal(Me.Init_Cash.Text) / Convert.ToDecimal(Common_Func.MyNVL(Me.AnalyzerGrid(1, 2))), 0)) * Common_Func.MyNVL(Me.AnalyzerGrid(RowNo, 2)), 2)
+            Me.AnalyzerGrid(RowNo, 15) = Math.Round((Math.Floor(Convert.ToDecimal(Me.Init_Cash.Text) / Convert.ToDecimal(Common_Func.MyNVL(Me.AnalyzerGrid(1, 2))))) * Common_Func.MyNVL(Me.AnalyzerGrid(RowNo, 2)), 2)
             If Me.AnalyzerGrid(RowNo, 10) = "Buy" Then
                 MyteampTotal = Tbot + (Common_Func.MyNVL(Me.AnalyzerGrid(RowNo, 6)) * Me.AnalyzerGrid(RowNo, 2))
                 Tbot = Math.Round(MyteampTotal, 2)
@@ -412,7 +412,7 @@ Public Class FRM_Analyzer
         "Aim Best Portfolio Value : " & Convert.ToString(TPV) & vbCrLf & _
         "AIM's investor @ : (" & Me.AnalyzerGrid(Me.AnalyzerGrid.Rows.Count - 1, 1) & ") :: " & Me.AnalyzerGrid(Me.AnalyzerGrid.Rows.Count - 1, 14) & vbCrLf & _
          "Buy/Hold Investor @ : (" & Me.AnalyzerGrid(Me.AnalyzerGrid.Rows.Count - 1, 1) & ") :: " & Me.AnalyzerGrid(Me.AnalyzerGrid.Rows.Count - 1, 15) & vbCrLf & _
-         "Buy/Hold Investor Shares Owned : " & Math.Round(Convert.ToDecimal(Me.Init_Cash.Text) / Convert.ToDecimal(Common_Func.MyNVL(Me.AnalyzerGrid(1, 2))), 0) & vbCrLf & _
+         "Buy/Hold Investor Shares Owned : " & Math.Floor(Convert.ToDecimal(Me.Init_Cash.Text) / Convert.ToDecimal(Common_Func.MyNVL(Me.AnalyzerGrid(1, 2)))) & vbCrLf & _
           "Buy/Hold Investor Profit (Loss) : " & BHIPL & vbCrLf & _
            "Buy/Hold Simple Return : " & BHISR & vbCrLf & _
         vbCrLf & "Buy and Hold Investors are 100% at risk -- that is, 100% of their money is in the market." & vbCrLf & _

@@ -147,6 +147,10 @@ Partial Public Class Frm_CP
         ' The combo items are the strings "1" to "5", so CType turns the selection into the row
         ' count.
         Call Show_Set_Sec_inputs(CType(Me.TB4_NoSec.SelectedItem, Integer))
+        ' A hidden row's rate leaves the summed rate.
+        For Each RateBox As TextBox In New TextBox() {TB4_SecSR2, TB4_SecSR3, TB4_SecSR4, TB4_SecSR5}
+            If Not RateBox.Visible And RateBox.Text <> "" Then RateBox.Text = "" : TB4_SecSR1_LostFocus(sender, e)
+        Next
         ' The S and R buttons move back to row 1 because it is the only row always shown.
         BTN_ISymbol.Location = New System.Drawing.Point(BTN_ISymbol.Location.X, TB4_SecS1.Location.Y)
 
@@ -764,8 +768,11 @@ Partial Public Class Frm_CP
                 HttpReq.Pipelined = True 'Optional, to allow pipeline
                 HttpResp = CType(HttpReq.GetResponse, System.Net.HttpWebResponse)
                 stmResponseReader = New System.IO.StreamReader(HttpResp.GetResponseStream)
-                strResponse = stmResponseReader.ReadToEnd 'Read all that data into memory!
-                stmResponseReader.Close() : HttpReq.Abort() : HttpResp.Close()
+                Try
+                    strResponse = stmResponseReader.ReadToEnd 'Read all that data into memory!
+                Finally
+                    stmResponseReader.Close() : HttpReq.Abort() : HttpResp.Close()
+                End Try
                 If Trim(strResponse).Length <> 0 Then
                     Dim Sp_in, Ep_in As Integer
                     ' The price is the text between the first "<big><b>" and the next

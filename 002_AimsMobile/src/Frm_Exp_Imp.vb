@@ -25,9 +25,9 @@ Public Class Frm_Exp_Imp
         ' On tab 4 the caption is "&Finish", so a click here saves instead of stepping.
         If Btn_Next.Text = "&Next" Then
             If Me.Exp_Tab.SelectedIndex <= 4 And Btn_Next.Text = "&Next" Then
-                ' Only import is stopped on tab 3 with a blank file, since Import_P reads that
-                ' file as soon as tab 4 opens.
-                If (Me.Exp_Tab.SelectedIndex = 3 And Me.RD1.Checked = True And Trim(Me.DataFile.Text).Length = 0) Then
+                ' Tab 3 stops with a blank file: Import_P reads that file as soon as tab 4 opens,
+                ' and the export is written there on Finish.
+                If (Me.Exp_Tab.SelectedIndex = 3 And Trim(Me.DataFile.Text).Length = 0) Then
                     Call Common_Func.DisplayMessage("Invalid / Missing Data File [Exported.Xml]", 2)
                 Else
                     ' Moving onto tab 4 raises SelectedIndexChanged, which runs Export_P or

@@ -26,7 +26,7 @@ Partial Public Class Frm_PV
                     IsValid = False
                     Common_Func.DisplayMessage("Security Symbol (1) Cannot Be Empty", 2)
                     TB3_SecS1.Focus()
-                ElseIf Convert.ToDouble(Common_Func.MyNVL(Trim(TB3_SecSR1.Text))) = 0 Then
+                ElseIf Convert.ToDouble(Common_Func.MyNVL(Trim(TB3_SecSR1.Text))) <= 0 Then
                     IsValid = False
                     Common_Func.DisplayMessage("Invalid Security Symbol Rate (1)", 2)
                     TB3_SecSR1.Focus()
@@ -36,7 +36,7 @@ Partial Public Class Frm_PV
                     IsValid = False
                     Common_Func.DisplayMessage("Security Symbol (1) Cannot Be Empty", 2)
                     TB3_SecS1.Focus()
-                ElseIf Convert.ToDouble(Common_Func.MyNVL(Trim(TB3_SecSR1.Text))) = 0 Then
+                ElseIf Convert.ToDouble(Common_Func.MyNVL(Trim(TB3_SecSR1.Text))) <= 0 Then
                     IsValid = False
                     Common_Func.DisplayMessage("Invalid Security Symbol Rate (1)", 2)
                     TB3_SecSR1.Focus()
@@ -44,7 +44,7 @@ Partial Public Class Frm_PV
                     IsValid = False
                     Common_Func.DisplayMessage("Security Symbol (2) Cannot Be Empty", 2)
                     TB3_SecS2.Focus()
-                ElseIf Convert.ToDouble(Common_Func.MyNVL(Trim(TB3_SecSR2.Text))) = 0 Then
+                ElseIf Convert.ToDouble(Common_Func.MyNVL(Trim(TB3_SecSR2.Text))) <= 0 Then
                     IsValid = False
                     Common_Func.DisplayMessage("Invalid Security Symbol Rate (2)", 2)
                     TB3_SecSR2.Focus()
@@ -224,6 +224,10 @@ Partial Public Class Frm_PV
         ' ReadXml names tables after the XML elements, so the file must hold PORTFOLIO_GRAPH rows
         ' or the lookups below fail on a missing table.
         DS.ReadXml(XmlR)
+        ' The data set now holds the rows, so the reader and stream are closed before any lookup
+        ' or conversion below can fail.
+        XmlR.Close()
+        FS.Close()
 
         ' The last row in file order is taken as the latest record, so the next transaction id is
         ' its TRANS_ID plus one: a last TRANS_ID of 41 gives 42. An empty PORTFOLIO_GRAPH table
@@ -255,13 +259,9 @@ Partial Public Class Frm_PV
         L_BNK_Intrest = Convert.ToDecimal(DS.Tables("PORTFOLIO_GRAPH").Rows(DS.Tables("PORTFOLIO_GRAPH").Rows.Count - 1).Item("BANK_INTREST"))
         L_Commision = Convert.ToDecimal(DS.Tables("PORTFOLIO_GRAPH").Rows(DS.Tables("PORTFOLIO_GRAPH").Rows.Count - 1).Item("COMMISION"))
         L_BH_Investor = Convert.ToDecimal(DS.Tables("PORTFOLIO_GRAPH").Rows(DS.Tables("PORTFOLIO_GRAPH").Rows.Count - 1).Item("LSI_PORTFOLIO_VALUE"))
-        L_Cash_With = Convert.ToDecimal(DS.Tables("PORTFOLIO_GRAPH").Rows(DS.Tables("PORTFOLIO_GRAPH").Rows.Count - 1).Item("LSI_PORTFOLIO_VALUE"))
-        ' The reader and stream are closed here, after all values have been copied out of the data
-        ' set.
+        L_Cash_With = Convert.ToDecimal(DS.Tables("PORTFOLIO_GRAPH").Rows(DS.Tables("PORTFOLIO_GRAPH").Rows.Count - 1).Item("PORTFOLIO_Cash_Withdraw"))
         DS.Clear()
         DS = Nothing
-        XmlR.Close()
-        FS.Close()
     End Sub
 #End Region
 

@@ -219,10 +219,13 @@ Partial Public Class Frm_PV
                 req.Pipelined = 1
                 Dim resp As HttpWebResponse = req.GetResponse
                 Dim Rdr As New StreamReader(resp.GetResponseStream)
-                Str = Rdr.ReadToEnd
-                Rdr.Close()
-                req.Abort()
-                resp.Close()
+                Try
+                    Str = Rdr.ReadToEnd
+                Finally
+                    Rdr.Close()
+                    req.Abort()
+                    resp.Close()
+                End Try
                 If Trim(Str).Length = 0 Then
                     Return Get_Ticker_Rate
                 End If

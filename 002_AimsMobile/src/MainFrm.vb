@@ -415,7 +415,7 @@ Public Class MainFrm
         r("TRANS_ID") = 0
         r("TRANS_DT") = Format(Now, "dd-MMM-yyyy")
         r("SYMBOL_ID") = 1
-        r("SYMBOL_NAME") = "LMK"
+        r("SYMBOL_NAME") = "RLM"
         r("SYMBOL_RATE") = 10
         data.Tables("PORTFOLIO_TRANS_DETAIL").Rows.Add(r)
         r = Nothing

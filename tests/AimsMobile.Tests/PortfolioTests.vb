@@ -19,6 +19,9 @@ Public Class PortfolioTests
         wizard.Btn_Next.PerformClick()
         wizard.Init_Cash.Text = "10000"
         wizard.Btn_Next.PerformClick()
+        ' A third rate typed, then the row given up: its rate no longer counts.
+        wizard.TB4_NoSec.SelectedIndex = 2
+        TypeIn(wizard.TB4_SecSR3, "50", wizard.Brok_Comi)
         wizard.TB4_NoSec.SelectedIndex = 1
         wizard.TB4_SecS1.Text = "MSFT"
         wizard.TB4_SecS2.Text = "IBM"
@@ -99,6 +102,15 @@ Public Class PortfolioTests
     End Sub
 
     <Fact>
+    Public Sub AHalfSafeRoundsUp()
+        Growth().Btn_Next.PerformClick()
+        ' 166 units at 27.50 are 4565.00, and a tenth of that, 456.50, rounds up.
+        Dim wizard As Frm_PV = Update("17.50", "10")
+        Assert.Equal("457", wizard.SAFE.Text)
+        wizard.Dispose()
+    End Sub
+
+    <Fact>
     Public Sub ReportSumsTheTrades()
         Traded()
         Dim report As New RPT_Frm()
@@ -114,7 +126,8 @@ Public Class PortfolioTests
         report.Dispose()
     End Sub
 
-    Private Shared Sub ExportImport(ByVal import As Boolean, ByVal file As String)
+    ''' <summary>Takes Frm_Exp_Imp through its file page with the given file.</summary>
+    Private Shared Function ToFile(ByVal import As Boolean, ByVal file As String) As Frm_Exp_Imp
         Dim wizard As New Frm_Exp_Imp()
         wizard.Show()
         wizard.Btn_Next.PerformClick()
@@ -126,6 +139,11 @@ Public Class PortfolioTests
         End If
         wizard.DataFile.Text = file
         wizard.Btn_Next.PerformClick()
+        Return wizard
+    End Function
+
+    Private Shared Sub ExportImport(ByVal import As Boolean, ByVal file As String)
+        Dim wizard As Frm_Exp_Imp = ToFile(import, file)
         Assert.Equal("&Finish", wizard.Btn_Next.Text)
         wizard.Btn_Next.PerformClick()
     End Sub
@@ -133,6 +151,10 @@ Public Class PortfolioTests
     <Fact>
     Public Sub ExportedPortfolioImportsWithBothSecurities()
         Growth().Btn_Next.PerformClick()
+        Dim wizard As Frm_Exp_Imp = Nothing
+        Assert.Equal({"Invalid / Missing Data File [Exported.Xml]"}, Ui.Dialogs(Sub() wizard = ToFile(False, "")))
+        Assert.Equal(3, wizard.Exp_Tab.SelectedIndex)
+        wizard.Dispose()
         Dim file As String = Path.Combine(Path.GetTempPath(), "aims-export.xml")
         ExportImport(False, file)
         ExportImport(True, file)
