@@ -782,7 +782,8 @@ Partial Public Class Frm_CP
                     Sp_in = InStr(1, strResponse, "<big><b>", CompareMethod.Text)
                     Ep_in = InStr(Sp_in + 8, strResponse, "</b></big>", CompareMethod.Text)
                     strResponse = Mid(strResponse, Sp_in + 8, (Ep_in - 1) - (Sp_in + 7))
-                    Get_Ticker_Rate = Convert.ToDouble(strResponse)
+                    ' The page writes the rate with a dot, whatever the device's culture.
+                    Get_Ticker_Rate = Convert.ToDouble(strResponse, Globalization.CultureInfo.InvariantCulture)
                 End If
 
             End If
