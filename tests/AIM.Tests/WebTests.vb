@@ -59,15 +59,8 @@ Public Class WebTests
         form.Dispose()
         MainFrm.IsMultiRate = False
         ' The page's dot is read as the decimal point where the culture writes a comma.
-        Dim culture As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
-        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("de-DE")
-        Try
-            form = Fetch("MSFT", False)
-            Assert.Equal("27,5", MainFrm.IRate)
-            form.Dispose()
-        Finally
-            Threading.Thread.CurrentThread.CurrentCulture = culture
-        End Try
+        Ui.UnderCommaCulture(Sub() Fetch("MSFT", False).Dispose())
+        Assert.Equal("27,5", MainFrm.IRate)
     End Sub
 
     <Fact>

@@ -35,14 +35,8 @@ Public Class WebTests
             End Sub)
         Assert.Equal("96.25", create.TB4_SecSR1.Text)
         ' The page's dot is read as the decimal point where the culture writes a comma.
-        Dim culture As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
-        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("de-DE")
-        Try
-            Ui.Dialogs(Sub() create.Btn_Internet_Rate.PerformClick())
-            Assert.Equal("96,25", create.TB4_SecSR1.Text)
-        Finally
-            Threading.Thread.CurrentThread.CurrentCulture = culture
-        End Try
+        Ui.UnderCommaCulture(Sub() Ui.Dialogs(Sub() create.Btn_Internet_Rate.PerformClick()))
+        Assert.Equal("96,25", create.TB4_SecSR1.Text)
         create.Dispose()
         Dim update As New Frm_PV()
         Ui.Dialogs(

@@ -55,6 +55,17 @@ Public Module Ui
         Return texts
     End Function
 
+    ''' <summary>Runs the action where the culture writes decimals with a comma (de-DE).</summary>
+    Public Sub UnderCommaCulture(ByVal action As Action)
+        Dim culture As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("de-DE")
+        Try
+            action()
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = culture
+        End Try
+    End Sub
+
     ''' <summary>Clicks a control that has no PerformClick, such as a label.</summary>
     Public Sub Click(ByVal target As Control)
         GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(target, {EventArgs.Empty})
