@@ -2,9 +2,6 @@ Imports System.Drawing.Drawing2D
 Imports System.Drawing.Imaging
 Partial Public Class Frm_ALZ
     Inherits System.Windows.Forms.Form
-#Region " Windows Form Designer generated code "
-
-#End Region
 
 
     ''' <summary>

@@ -1,4 +1,3 @@
-#Region " Frm_ALZ "
 Partial Public Class Frm_ALZ
     Inherits System.Windows.Forms.Form
 
@@ -23,6 +22,3 @@ Partial Public Class Frm_ALZ
         End Try
     End Sub
 End Class
-
-
-#End Region

@@ -4,9 +4,6 @@ Imports System.IO
 Partial Public Class PT_Wizard
     Inherits System.Windows.Forms.Form
 
-#Region " Windows Form Designer generated code "
-
-#End Region
 
     ''' <summary>
     ''' The action text must match "R.Cash Out", "Buy", "Sell" or "Hold" exactly. Any other value,
