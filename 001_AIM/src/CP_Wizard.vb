@@ -183,7 +183,6 @@ Public Class CP_Wizard
     End Sub
 
     Private Sub Btn_Internet_Rate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Btn_Internet_Rate.Click
-        Dim VF_Flag As Boolean = True
         If Not Trim(TB4_SecS1.Text).Length = 0 Then
             MainFrm.ISymbol = Trim(TB4_SecS1.Text)
             ' The symbol goes in and the rate comes back through MainFrm fields. CFrm_IRate is
@@ -300,7 +299,7 @@ Public Class CP_Wizard
         ' Each unit costs the sum of all grid rates, so one unit is one of every security.
         ' Rounding to nearest can overshoot the cash, which the next check undoes. For example,
         ' 5000 / 30 = 166.67 rounds to 167, but 167 * 30 = 5010 > 5000, so it drops to 166.
-        VShrOwned = CLng(Math.Round(Convert.ToDouble(VCash) / CDbl(Trim(TB4_SecSum.Text.ToString)), 0))
+        VShrOwned = CLng(Math.Round(Convert.ToDouble(VCash) / CDbl(Trim(TB4_SecSum.Text)), 0))
         If ((VShrOwned) * CDbl(Trim(TB4_SecSum.Text))) > VCash Then
             VShrOwned = VShrOwned - 1
         End If
@@ -421,7 +420,7 @@ Public Class CP_Wizard
         End If
     End Sub
 
-    Private Sub G2BTN_Del_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TP4BTN_Del.Click
+    Private Sub TP4BTN_Del_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TP4BTN_Del.Click
         'Delete Row
         If CPGridTbl.Rows.Count <> 0 Then
             Dim VIndex As Integer = CPGrid.CurrentCell.RowNumber

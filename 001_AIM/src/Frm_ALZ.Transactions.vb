@@ -27,7 +27,7 @@ Partial Public Class Frm_ALZ
             ' With buying unchecked, any shortfall is added to TMIC and cash is reset to 0. For
             ' example, cash of -150 adds 150 to TMIC.
             If Buy_Chk.Checked = False And CDbl(AnalyzerGrid(R, 8).ToString) < 0 Then
-                TMIC = TMIC + CDbl(CDbl(AnalyzerGrid(R, 8).ToString) * -1)
+                TMIC = TMIC + CDbl(AnalyzerGrid(R, 8).ToString) * -1
                 AnalyzerGrid(R, 8) = 0
                 AnalyzerGrid.ShowCellLabels = True
             End If

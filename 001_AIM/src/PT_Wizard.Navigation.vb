@@ -208,7 +208,7 @@ Partial Public Class PT_Wizard
     End Sub
 
 
-    Private Sub TP1_Sel_Port_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TP1_P_Name.SelectedIndexChanged
+    Private Sub TP1_P_Name_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TP1_P_Name.SelectedIndexChanged
         ' The ID list is index-aligned with the name list and must be filled in the same order.
         TP1_P_ID.SelectedIndex = TP1_P_Name.SelectedIndex
         TB3_SecSR1.Text = ""
@@ -293,36 +293,36 @@ Partial Public Class PT_Wizard
     End Function
 
     Public Sub Get_Last_Graph_Values()
-        Dim ass_ds As New DataSet
-        ass_ds.ReadXml(Application.StartupPath + "\Data\" + "P" & Me.TP1_P_ID.SelectedItem.ToString & "G_Data.xml")
+        Dim Graph_ds As New DataSet
+        Graph_ds.ReadXml(Application.StartupPath + "\Data\" + "P" & Me.TP1_P_ID.SelectedItem.ToString & "G_Data.xml")
         ' The graph file must hold at least one row. The next transaction ID follows the last
         ' row's TRANS_ID.
-        T_ID = CDbl(ass_ds.Tables("PORTFOLIO_GRAPH").Rows(ass_ds.Tables("PORTFOLIO_GRAPH").Rows.Count - 1).Item("TRANS_ID").ToString) + 1
+        T_ID = CDbl(Graph_ds.Tables("PORTFOLIO_GRAPH").Rows(Graph_ds.Tables("PORTFOLIO_GRAPH").Rows.Count - 1).Item("TRANS_ID").ToString) + 1
 
         ' The serial number is one past the number of stored rows.
-        SN.Text = ass_ds.Tables("PORTFOLIO_GRAPH").Rows.Count + 1
+        SN.Text = Graph_ds.Tables("PORTFOLIO_GRAPH").Rows.Count + 1
 
         Req_Cash = Nothing
         ' The first row's rate is kept for the buy-and-hold comparison in Set_New_Trade_Value.
-        L_First_Trans_Rate = Convert.ToDecimal(ass_ds.Tables("PORTFOLIO_GRAPH").Rows(0).Item("TRANS_RATE"))
-        L_Trans_Rate = Convert.ToDecimal(ass_ds.Tables("PORTFOLIO_GRAPH").Rows(ass_ds.Tables("PORTFOLIO_GRAPH").Rows.Count - 1).Item("TRANS_RATE"))
-        L_Stk_Value = Convert.ToDecimal(ass_ds.Tables("PORTFOLIO_GRAPH").Rows(ass_ds.Tables("PORTFOLIO_GRAPH").Rows.Count - 1).Item("STK_VALUE"))
-        L_Shr_Owned = ass_ds.Tables("PORTFOLIO_GRAPH").Rows(ass_ds.Tables("PORTFOLIO_GRAPH").Rows.Count - 1).Item("SHR_OWNED").ToString
-        L_Shr_Bot = ass_ds.Tables("PORTFOLIO_GRAPH").Rows(ass_ds.Tables("PORTFOLIO_GRAPH").Rows.Count - 1).Item("SHR_BOT").ToString
-        L_Shr_Sold = ass_ds.Tables("PORTFOLIO_GRAPH").Rows(ass_ds.Tables("PORTFOLIO_GRAPH").Rows.Count - 1).Item("SHR_SOLD")
-        L_Cash = Convert.ToDecimal(ass_ds.Tables("PORTFOLIO_GRAPH").Rows(ass_ds.Tables("PORTFOLIO_GRAPH").Rows.Count - 1).Item("CASH"))
-        L_P_Control = Convert.ToDecimal(ass_ds.Tables("PORTFOLIO_GRAPH").Rows(ass_ds.Tables("PORTFOLIO_GRAPH").Rows.Count - 1).Item("PORTFOLIO_CONTROL"))
-        L_Action = Convert.ToString(ass_ds.Tables("PORTFOLIO_GRAPH").Rows(ass_ds.Tables("PORTFOLIO_GRAPH").Rows.Count - 1).Item("BUY_SELL_HOLD"))
-        L_Advice = Convert.ToDecimal(ass_ds.Tables("PORTFOLIO_GRAPH").Rows(ass_ds.Tables("PORTFOLIO_GRAPH").Rows.Count - 1).Item("ADVICE"))
-        L_MRKT_ORDER = Convert.ToDecimal(ass_ds.Tables("PORTFOLIO_GRAPH").Rows(ass_ds.Tables("PORTFOLIO_GRAPH").Rows.Count - 1).Item("MRKT_ORDER"))
-        L_P_Value = Convert.ToDecimal(ass_ds.Tables("PORTFOLIO_GRAPH").Rows(ass_ds.Tables("PORTFOLIO_GRAPH").Rows.Count - 1).Item("PORTFOLIO_VALUE"))
-        L_BNK_Intrest = Convert.ToDecimal(ass_ds.Tables("PORTFOLIO_GRAPH").Rows(ass_ds.Tables("PORTFOLIO_GRAPH").Rows.Count - 1).Item("BANK_INTREST"))
-        L_Commision = Convert.ToDecimal(ass_ds.Tables("PORTFOLIO_GRAPH").Rows(ass_ds.Tables("PORTFOLIO_GRAPH").Rows.Count - 1).Item("COMMISION"))
-        L_BH_Investor = Convert.ToDecimal(ass_ds.Tables("PORTFOLIO_GRAPH").Rows(ass_ds.Tables("PORTFOLIO_GRAPH").Rows.Count - 1).Item("LSI_PORTFOLIO_VALUE"))
-        L_Cash_With = Convert.ToDecimal(ass_ds.Tables("PORTFOLIO_GRAPH").Rows(ass_ds.Tables("PORTFOLIO_GRAPH").Rows.Count - 1).Item("PORTFOLIO_Cash_Withdraw"))
+        L_First_Trans_Rate = Convert.ToDecimal(Graph_ds.Tables("PORTFOLIO_GRAPH").Rows(0).Item("TRANS_RATE"))
+        L_Trans_Rate = Convert.ToDecimal(Graph_ds.Tables("PORTFOLIO_GRAPH").Rows(Graph_ds.Tables("PORTFOLIO_GRAPH").Rows.Count - 1).Item("TRANS_RATE"))
+        L_Stk_Value = Convert.ToDecimal(Graph_ds.Tables("PORTFOLIO_GRAPH").Rows(Graph_ds.Tables("PORTFOLIO_GRAPH").Rows.Count - 1).Item("STK_VALUE"))
+        L_Shr_Owned = Graph_ds.Tables("PORTFOLIO_GRAPH").Rows(Graph_ds.Tables("PORTFOLIO_GRAPH").Rows.Count - 1).Item("SHR_OWNED").ToString
+        L_Shr_Bot = Graph_ds.Tables("PORTFOLIO_GRAPH").Rows(Graph_ds.Tables("PORTFOLIO_GRAPH").Rows.Count - 1).Item("SHR_BOT").ToString
+        L_Shr_Sold = Graph_ds.Tables("PORTFOLIO_GRAPH").Rows(Graph_ds.Tables("PORTFOLIO_GRAPH").Rows.Count - 1).Item("SHR_SOLD")
+        L_Cash = Convert.ToDecimal(Graph_ds.Tables("PORTFOLIO_GRAPH").Rows(Graph_ds.Tables("PORTFOLIO_GRAPH").Rows.Count - 1).Item("CASH"))
+        L_P_Control = Convert.ToDecimal(Graph_ds.Tables("PORTFOLIO_GRAPH").Rows(Graph_ds.Tables("PORTFOLIO_GRAPH").Rows.Count - 1).Item("PORTFOLIO_CONTROL"))
+        L_Action = Convert.ToString(Graph_ds.Tables("PORTFOLIO_GRAPH").Rows(Graph_ds.Tables("PORTFOLIO_GRAPH").Rows.Count - 1).Item("BUY_SELL_HOLD"))
+        L_Advice = Convert.ToDecimal(Graph_ds.Tables("PORTFOLIO_GRAPH").Rows(Graph_ds.Tables("PORTFOLIO_GRAPH").Rows.Count - 1).Item("ADVICE"))
+        L_MRKT_ORDER = Convert.ToDecimal(Graph_ds.Tables("PORTFOLIO_GRAPH").Rows(Graph_ds.Tables("PORTFOLIO_GRAPH").Rows.Count - 1).Item("MRKT_ORDER"))
+        L_P_Value = Convert.ToDecimal(Graph_ds.Tables("PORTFOLIO_GRAPH").Rows(Graph_ds.Tables("PORTFOLIO_GRAPH").Rows.Count - 1).Item("PORTFOLIO_VALUE"))
+        L_BNK_Intrest = Convert.ToDecimal(Graph_ds.Tables("PORTFOLIO_GRAPH").Rows(Graph_ds.Tables("PORTFOLIO_GRAPH").Rows.Count - 1).Item("BANK_INTREST"))
+        L_Commision = Convert.ToDecimal(Graph_ds.Tables("PORTFOLIO_GRAPH").Rows(Graph_ds.Tables("PORTFOLIO_GRAPH").Rows.Count - 1).Item("COMMISION"))
+        L_BH_Investor = Convert.ToDecimal(Graph_ds.Tables("PORTFOLIO_GRAPH").Rows(Graph_ds.Tables("PORTFOLIO_GRAPH").Rows.Count - 1).Item("LSI_PORTFOLIO_VALUE"))
+        L_Cash_With = Convert.ToDecimal(Graph_ds.Tables("PORTFOLIO_GRAPH").Rows(Graph_ds.Tables("PORTFOLIO_GRAPH").Rows.Count - 1).Item("PORTFOLIO_Cash_Withdraw"))
 
-        ass_ds.Clear()
-        ass_ds = Nothing
+        Graph_ds.Clear()
+        Graph_ds = Nothing
     End Sub
 
     Public Sub Set_New_Trade_Value()
@@ -335,9 +335,9 @@ Partial Public Class PT_Wizard
         ' cash. Otherwise the last trade is applied at its rate: 10 shares bought at 25 take 250
         ' from cash.
         If L_Action = "Buy" And Not (T_ID - 1) = 0 Then
-            CASH.Text = CASH.Text.ToString - MyNVL((L_Shr_Bot.ToString)) * MyNVL(L_Trans_Rate.ToString)
+            CASH.Text = CASH.Text - MyNVL(L_Shr_Bot.ToString) * MyNVL(L_Trans_Rate.ToString)
         ElseIf L_Action = "Sell" And Not (T_ID - 1) = 0 Then
-            CASH.Text = CASH.Text.ToString + MyNVL((L_Shr_Sold.ToString)) * MyNVL(L_Trans_Rate.ToString)
+            CASH.Text = CASH.Text + MyNVL(L_Shr_Sold.ToString) * MyNVL(L_Trans_Rate.ToString)
         End If
 
         SHR_OWNED.Text = L_Shr_Owned.ToString
@@ -367,7 +367,7 @@ Partial Public Class PT_Wizard
 
         ' Mode "1" trades only the part of the advice beyond SAFE and holds unless that exceeds
         ' 100. For example, advice 600 with SAFE 500 leaves 100, which is a Hold with 100 below.
-        If TP1_P_Mode.Text.ToString = "1" Then
+        If TP1_P_Mode.Text = "1" Then
             If (MyNVL(ADVICE.Text) - MyNVL(SAFE.Text)) <= 100 Then
                 MRKT_ORDER_BELOW.Text = MyRound(MyNVL(ADVICE.Text) - MyNVL(SAFE.Text)).ToString
                 MRKT_ORDER.Text = "0"
@@ -376,7 +376,7 @@ Partial Public Class PT_Wizard
                 MRKT_ORDER.Text = MyRound(MyNVL(ADVICE.Text) - MyNVL(SAFE.Text)).ToString
                 MRKT_ORDER_BELOW.Text = "0"
             End If
-        ElseIf TP1_P_Mode.Text.ToString = "0" Then
+        ElseIf TP1_P_Mode.Text = "0" Then
             ' Mode "0" trades the full advice unless it is under SAFE.
             If MyNVL(ADVICE.Text) < MyNVL(SAFE.Text) Then
                 MRKT_ORDER_BELOW.Text = MyNVL(ADVICE.Text).ToString
@@ -392,7 +392,7 @@ Partial Public Class PT_Wizard
         ' A user order replaces the computed one only when it is positive and smaller. The
         ' computed figure is kept in OrgMrktOrd.
         If MyNVL(UsrMrkOrd.Text) > 0 And MyNVL(UsrMrkOrd.Text) < MyNVL(MRKT_ORDER.Text) Then
-            OrgMrktOrd = MRKT_ORDER.Text.ToString
+            OrgMrktOrd = MRKT_ORDER.Text
             MRKT_ORDER.Text = MyNVL(UsrMrkOrd.Text).ToString
         End If
 
@@ -431,7 +431,7 @@ Partial Public Class PT_Wizard
             SHR_BOT.Text = "0"
         End If
 
-        If BUY_SELL_HOLD.Text = "Sell" And Not MRKT_ORDER.Text.ToString = 0 Then
+        If BUY_SELL_HOLD.Text = "Sell" And Not MRKT_ORDER.Text = 0 Then
             SHR_SOLD.Text = MyRound(MyNVL(MRKT_ORDER.Text) / MyNVL(TB3_SecSum.Text)).ToString
 
             If MyNVL(SHR_SOLD.Text) * MyNVL(TB3_SecSum.Text) > MyRound(MyNVL(MRKT_ORDER.Text)) Then

@@ -201,7 +201,7 @@ Partial Public Class PT_Wizard
 
         'Start of negative
 
-        TP4_lbl_IsCashAvail_V.Text = MyNVL(Me.B4_Cash_InHand.ToString()) + MyNVL(Tp4_ad_cash.Text.ToString()) - MyNVL(Tp4_Brok_Comi.Text.ToString()) - MyNVL(Tp4_withd_cash.Text.ToString())
+        TP4_lbl_IsCashAvail_V.Text = MyNVL(Me.B4_Cash_InHand.ToString()) + MyNVL(Tp4_ad_cash.Text) - MyNVL(Tp4_Brok_Comi.Text) - MyNVL(Tp4_withd_cash.Text)
 
         ' Available cash is cash in hand plus added cash, less commission and withdrawal. For
         ' example, 1000 + 200 - 15 - 100 = 1085. The trade values are recalculated only when the
@@ -216,7 +216,7 @@ Partial Public Class PT_Wizard
     Private Sub Tp4_ad_cash_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Tp4_ad_cash.TextChanged
         'Start of addcash
 
-        TP4_lbl_IsCashAvail_V.Text = MyNVL(Me.B4_Cash_InHand.ToString()) + MyNVL(Tp4_ad_cash.Text.ToString()) - MyNVL(Tp4_Brok_Comi.Text.ToString()) - MyNVL(Tp4_withd_cash.Text.ToString())
+        TP4_lbl_IsCashAvail_V.Text = MyNVL(Me.B4_Cash_InHand.ToString()) + MyNVL(Tp4_ad_cash.Text) - MyNVL(Tp4_Brok_Comi.Text) - MyNVL(Tp4_withd_cash.Text)
 
         ' Same formula as for commission. Only a positive added amount triggers a recalculation.
         If (MyNVL(Tp4_ad_cash.Text) > 0) Then
@@ -289,7 +289,6 @@ Partial Public Class PT_Wizard
 
     Private Sub Btn_Internet_Rate_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Btn_Internet_Rate.Click
         Dim InterFrm As Frm_SymRate
-        Dim CFrm_IRate As Boolean = True
 
         ' MainFrm fields carry the arguments and the result between this form and Frm_SymRate.
         ' CFrm_IRate is true only while the dialog is open.
@@ -298,7 +297,7 @@ Partial Public Class PT_Wizard
         If Trim(CPGridTbl.Rows(CPGrid.CurrentCell.RowNumber).Item(0).ToString()).Length <> 0 Then
 
             MainFrm.ISymbol = Trim(CPGridTbl.Rows(CPGrid.CurrentCell.RowNumber).Item(0).ToString())
-            MainFrm.CFrm_IRate = CFrm_IRate
+            MainFrm.CFrm_IRate = True
             InterFrm = New Frm_SymRate()
             InterFrm.ShowDialog()
             ' The fetched rate only fills the editor box. It reaches the grid only when Add_Symbol
@@ -453,12 +452,12 @@ Partial Public Class PT_Wizard
 
         'start of withdraw
         If IsNumeric(Trim(Tp4_withd_cash.Text)) = True Then
-            If MyNVL(Trim(Tp4_withd_cash.Text.ToString())) > 0 Then
+            If MyNVL(Trim(Tp4_withd_cash.Text)) > 0 Then
                 ' The balance left after the withdrawal must stay above zero. For example, with
                 ' 500 in hand, nothing added and a commission of 10, a withdrawal of 490 is
                 ' refused because it leaves 0, while 489 is accepted.
-                If MyNVL(Me.B4_Cash_InHand.ToString()) + MyNVL(Tp4_ad_cash.Text.ToString()) - MyNVL(Tp4_Brok_Comi.Text.ToString()) - MyNVL(Trim(Tp4_withd_cash.Text.ToString())) > 0 Then
-                    TP4_lbl_IsCashAvail_V.Text = MyNVL(Me.B4_Cash_InHand.ToString()) + MyNVL(Tp4_ad_cash.Text.ToString()) - MyNVL(Tp4_Brok_Comi.Text.ToString()) - MyNVL(Trim(Tp4_withd_cash.Text.ToString()))
+                If MyNVL(Me.B4_Cash_InHand.ToString()) + MyNVL(Tp4_ad_cash.Text) - MyNVL(Tp4_Brok_Comi.Text) - MyNVL(Trim(Tp4_withd_cash.Text)) > 0 Then
+                    TP4_lbl_IsCashAvail_V.Text = MyNVL(Me.B4_Cash_InHand.ToString()) + MyNVL(Tp4_ad_cash.Text) - MyNVL(Tp4_Brok_Comi.Text) - MyNVL(Trim(Tp4_withd_cash.Text))
                 Else
                     DisplayMessage(Tp4_withd_cash.Text + " Cash is not available.Current portfolio cash reserve is : " & MyNVL(Me.B4_Cash_InHand.ToString()) + MyNVL(Tp4_ad_cash.Text) - MyNVL(Tp4_Brok_Comi.Text), 2)
                     ' Resetting the text fires this handler again with "0", which recomputes the
@@ -466,12 +465,12 @@ Partial Public Class PT_Wizard
                     Tp4_withd_cash.Text = "0"
                 End If
             Else
-                TP4_lbl_IsCashAvail_V.Text = MyNVL(Me.B4_Cash_InHand.ToString()) + MyNVL(Tp4_ad_cash.Text.ToString()) - MyNVL(Tp4_Brok_Comi.Text.ToString())
+                TP4_lbl_IsCashAvail_V.Text = MyNVL(Me.B4_Cash_InHand.ToString()) + MyNVL(Tp4_ad_cash.Text) - MyNVL(Tp4_Brok_Comi.Text)
 
             End If
         Else
             ' Text that is not numeric is left out of the available cash and left in the box.
-            TP4_lbl_IsCashAvail_V.Text = MyNVL(Me.B4_Cash_InHand.ToString()) + MyNVL(Tp4_ad_cash.Text.ToString()) - MyNVL(Tp4_Brok_Comi.Text.ToString())
+            TP4_lbl_IsCashAvail_V.Text = MyNVL(Me.B4_Cash_InHand.ToString()) + MyNVL(Tp4_ad_cash.Text) - MyNVL(Tp4_Brok_Comi.Text)
 
         End If
 
@@ -483,7 +482,7 @@ Partial Public Class PT_Wizard
         'End of withdraw
 
     End Sub
-    Private Sub BtnUsrMrkHlpHlp_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnUsrMrkHlp.Click
+    Private Sub BtnUsrMrkHlp_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnUsrMrkHlp.Click
 
         ' This only shows the rule for the user's market order. Nothing in this form enforces it.
         MessageBox.Show("Market order cannot be " + vbNewLine + _
