@@ -356,16 +356,16 @@ Partial Public Class Frm_ALZ
         ' Whole shares the stock cash can buy. Rounding may go one share over, so the next check
         ' drops one: 800 stock cash at a rate of 30.00 gives 26.67, rounds to 27, costs 810, and
         ' becomes 26. A rate of 0 overflows here and ReadFromFiles reports it as a bad file.
-        NewSalable_p = System.Math.Round(Convert.ToDouble(STK) / CDbl((AnalyzerGrid(1, 2)).ToString), 0)
-        If NewSalable_p * CDbl((AnalyzerGrid(1, 2)).ToString) > Convert.ToDouble(STK) Then
+        NewSalable_p = System.Math.Round(Convert.ToDouble(STK) / CDbl(AnalyzerGrid(1, 2).ToString), 0)
+        If NewSalable_p * CDbl(AnalyzerGrid(1, 2).ToString) > Convert.ToDouble(STK) Then
             NewSalable_p = NewSalable_p - 1
         End If
         ' Cash left after buying whole shares moves into the reserve, so stock value plus reserve
         ' still equals the initial cash: 800 - 780 = 20, giving 200 + 20 = 220.
-        SafeC = Math.Round(CDec(SafeC + (Convert.ToDouble(STK) - NewSalable_p * CDbl((AnalyzerGrid(1, 2)).ToString))), 2)
-        AnalyzerGrid(1, 3) = Math.Round(NewSalable_p * CDbl((AnalyzerGrid(1, 2)).ToString), 2)
+        SafeC = Math.Round(CDec(SafeC + (Convert.ToDouble(STK) - NewSalable_p * CDbl(AnalyzerGrid(1, 2).ToString))), 2)
+        AnalyzerGrid(1, 3) = Math.Round(NewSalable_p * CDbl(AnalyzerGrid(1, 2).ToString), 2)
         ' The hidden Safe column holds 10% of the stock value, passed through MyRound.
-        AnalyzerGrid(1, 4) = MyRound(((AnalyzerGrid(1, 3)).ToString * 10) / 100)
+        AnalyzerGrid(1, 4) = MyRound((AnalyzerGrid(1, 3).ToString * 10) / 100)
         ' The buy-and-hold investor puts all initial cash into whole shares at the first rate,
         ' with the same round-then-step-down rule. 1000 at 30.00 gives 33 shares worth 990, and
         ' the unspent 10 is not counted.
@@ -386,10 +386,10 @@ Partial Public Class Frm_ALZ
         AnalyzerGrid(1, 13) = 0
         ' The cell text is converted to a number before adding, so in the example this is 780 +
         ' 220 = 1000, not joined text.
-        AnalyzerGrid(1, 14) = (AnalyzerGrid(1, 3)).ToString + SafeC
+        AnalyzerGrid(1, 14) = AnalyzerGrid(1, 3).ToString + SafeC
         AnalyzerGrid(1, 15) = IC
         ' Tbot adds the cost of shares bought, 26 x 30.00 = 780 on the first day.
-        Tbot = Tbot + MyNVL((AnalyzerGrid(1, 6)).ToString) * CDbl((AnalyzerGrid(1, 2)).ToString)
+        Tbot = Tbot + MyNVL(AnalyzerGrid(1, 6).ToString) * CDbl(AnalyzerGrid(1, 2).ToString)
         AnalyzerGrid(1, 16) = 0
         AnalyzerGrid(1, 17) = 0
         AnalyzerGrid(1, 18) = 0

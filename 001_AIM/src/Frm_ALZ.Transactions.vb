@@ -195,9 +195,9 @@ Partial Public Class Frm_ALZ
         If Trim(Symbol.Text).Length <> 0 Then '<<---Internet Symbol Navigation
             Try
                 ' The symbol is escaped so spaces or symbols like & stay inside the query string.
-                ' The quotes keep the URL as one argument to explorer.exe, and style 3 opens it
+                ' The quotes keep the URL as one argument to explorer.exe, and MaximizedFocus opens it
                 ' maximized with focus.
-                Call Shell("explorer.exe " & Chr(34) & "http://finance.yahoo.com/q/hp?g=m&s=" & Uri.EscapeDataString(Trim(Symbol.Text)) & Chr(34), 3)
+                Call Shell("explorer.exe " & Chr(34) & "http://finance.yahoo.com/q/hp?g=m&s=" & Uri.EscapeDataString(Trim(Symbol.Text)) & Chr(34), AppWinStyle.MaximizedFocus)
             Catch ex As Exception
                 ' This message shows the symbol unescaped.
                 DisplayMessage("Explorer Not Found.Visit: http://finance.yahoo.com/q/hp?s=" & Trim(Symbol.Text), 2)
