@@ -4,10 +4,6 @@ Imports System.Drawing.Drawing2D
 Partial Public Class Frm_PV
     Inherits System.Windows.Forms.Form
 
-#Region "Declaration"
-
-#End Region
-
 #Region "Check Data "
     ''' <summary>
     ''' Checks that each of the first N security symbols has text and a rate, where N is the count

@@ -1,10 +1,6 @@
 Partial Public Class Frm_PV
     Inherits System.Windows.Forms.Form
 
-#Region "Global Var"
-    'Transacations Inputs Variables
-#End Region
-
     ''' <summary>
     ''' Builds the next advice from the last stored trade plus the cash added, invested, withdrawn
     ''' and paid as commission.
