@@ -23,28 +23,28 @@ Module Common_Func
     End Function
     'If the value is blank or not numeric Then Replace with Zero (0)
     Public Function MyNVL(ByVal Val As Object) As Decimal
-        Dim blank As Decimal = 0
+        Dim Result As Decimal = 0
         If Convert.ToString(Trim(Val)).Length <> 0 Then
-            If IsNumeric(Trim(Val)) Then blank = Val
+            If IsNumeric(Trim(Val)) Then Result = Val
         End If
-        blank = Math.Round(blank, 2)
-        Return blank
+        Result = Math.Round(Result, 2)
+        Return Result
     End Function
     'NVLL = NVL + Rounding
     Public Function MyNvl_Round(ByVal Val As Object) As Decimal
-        Dim blank As Decimal = 0
+        Dim Result As Decimal = 0
         If Convert.ToString(Trim(Val)).Length <> 0 Then
-            If IsNumeric(Trim(Val)) Then blank = Val
+            If IsNumeric(Trim(Val)) Then Result = Val
         End If
 
-        blank = Math.Round(blank, 2)
+        Result = Math.Round(Result, 2)
         'If .5 or higher, round up to next whole number. A trailing zero ("2.50") is not counted.
-        If InStr(Convert.ToString(blank), ".5") = Convert.ToString(blank).TrimEnd("0"c).Length - 1 And InStr(Convert.ToString(blank), ".5") <> 0 Then
-            blank = Math.Round(Convert.ToDecimal(Convert.ToString(blank) & "1"), 0)
+        If InStr(Convert.ToString(Result), ".5") = Convert.ToString(Result).TrimEnd("0"c).Length - 1 And InStr(Convert.ToString(Result), ".5") <> 0 Then
+            Result = Math.Round(Convert.ToDecimal(Convert.ToString(Result) & "1"), 0)
         End If
-        blank = Math.Round(blank, 0)
+        Result = Math.Round(Result, 0)
 
-        Return blank
+        Return Result
     End Function
     Public Function DisplayMessage(ByVal str As String, ByVal i As Integer) As Object
 

@@ -23,7 +23,7 @@ Public Class FRM_Analyzer
     Dim BHIPL As String = ""
     Dim AimSR As String = ""
     Dim BHISR As String = ""
-    Dim Val As Decimal = 0
+    Dim SimpleReturn As Decimal = 0
 
     Private Sub MenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem1.Click
         Me.Close()
@@ -211,14 +211,14 @@ Public Class FRM_Analyzer
         ' 4980 and cash becomes 5020.
         Dim No_of_shares_divident As Decimal = Initial_invested_cash / Me.AnalyzerGrid(1, 2)
         Dim No_of_shares_bouth As Int64 = Convert.ToInt64(Math.Round(No_of_shares_divident, 0))
-        If CType(No_of_shares_bouth * Me.AnalyzerGrid(1, 2), Object) > Initial_invested_cash Then
+        If No_of_shares_bouth * Me.AnalyzerGrid(1, 2) > Initial_invested_cash Then
             No_of_shares_bouth = No_of_shares_bouth - 1
         End If
         No_of_shares_divident = More_invested_cash + (Initial_invested_cash - (No_of_shares_bouth * Me.AnalyzerGrid(1, 2)))
         More_invested_cash = Math.Round(No_of_shares_divident, 2)
         No_of_shares_divident = No_of_shares_bouth * Me.AnalyzerGrid(1, 2)
         Me.AnalyzerGrid(1, 3) = Math.Round(No_of_shares_divident, 2)
-        Me.AnalyzerGrid(1, 4) = Common_Func.MyRound(CType(Me.AnalyzerGrid(1, 3) * 10 / 100, Object))
+        Me.AnalyzerGrid(1, 4) = Common_Func.MyRound(Me.AnalyzerGrid(1, 3) * 10 / 100)
         ' Column 15 tracks a buy-and-hold investor putting all of Init_Cash in at row 1's price.
         ' For example, 10000 at 30.00 buys 333 shares worth 9990.
         cash_division_1 = Math.Round(Convert.ToDecimal(Me.Init_Cash.Text) / Convert.ToDecimal(Me.AnalyzerGrid(1, 2)), 0)
@@ -272,7 +272,7 @@ Public Class FRM_Analyzer
             End If
             Me.AnalyzerGrid(RowNo, 5) = Me.AnalyzerGrid(RowNo - 1, 5)
             Me.AnalyzerGrid(RowNo, 3) = Math.Round(Common_Func.MyNVL(Me.AnalyzerGrid(RowNo, 5)) * Common_Func.MyNVL(Me.AnalyzerGrid(RowNo, 2)), 2)
-            Me.AnalyzerGrid(RowNo, 4) = Common_Func.MyRound(CType(Me.AnalyzerGrid(RowNo, 3) * 10 / 100, Object))
+            Me.AnalyzerGrid(RowNo, 4) = Common_Func.MyRound(Me.AnalyzerGrid(RowNo, 3) * 10 / 100)
             Me.AnalyzerGrid(RowNo, 9) = Common_Func.MyRound(Convert.ToDecimal(Me.AnalyzerGrid(RowNo - 1, 9)))
 
             ' Column 9 carries the control value from the row above. Stock value above it signals
@@ -286,9 +286,9 @@ Public Class FRM_Analyzer
             End If
 
             If Me.AnalyzerGrid(RowNo, 10) = "Sell" Then
-                Me.AnalyzerGrid(RowNo, 11) = Common_Func.MyRound(CType(Me.AnalyzerGrid(RowNo, 3) - Me.AnalyzerGrid(RowNo, 9), Object))
+                Me.AnalyzerGrid(RowNo, 11) = Common_Func.MyRound(Me.AnalyzerGrid(RowNo, 3) - Me.AnalyzerGrid(RowNo, 9))
             ElseIf Me.AnalyzerGrid(RowNo, 10) = "Buy" Then
-                Me.AnalyzerGrid(RowNo, 11) = Common_Func.MyRound(CType(Me.AnalyzerGrid(RowNo, 9) - Me.AnalyzerGrid(RowNo, 3), Object))
+                Me.AnalyzerGrid(RowNo, 11) = Common_Func.MyRound(Me.AnalyzerGrid(RowNo, 9) - Me.AnalyzerGrid(RowNo, 3))
             Else
                 Me.AnalyzerGrid(RowNo, 11) = 0
             End If
@@ -315,7 +315,7 @@ Public Class FRM_Analyzer
                     Me.AnalyzerGrid(RowNo, 12) = 0
                     Me.AnalyzerGrid(RowNo, 10) = "Hold"
                 Else
-                    Me.AnalyzerGrid(RowNo, 12) = Common_Func.MyRound(Common_Func.MyNVL(CType(Me.AnalyzerGrid(RowNo, 11), Object)))
+                    Me.AnalyzerGrid(RowNo, 12) = Common_Func.MyRound(Common_Func.MyNVL(Me.AnalyzerGrid(RowNo, 11)))
                     Me.AnalyzerGrid(RowNo, 13) = 0
                 End If
             End If
@@ -371,7 +371,7 @@ Public Class FRM_Analyzer
         End If
     End Sub
     Private Sub Show_Summary()
-        Me.Val = 0
+        Me.SimpleReturn = 0
         ' Profit counts TMIC as invested money. A final total of 11000 on 10000 with 500 added
         ' gives 500. Negative results are shown in parentheses.
         If Common_Func.MyNVL(Me.AnalyzerGrid(Me.AnalyzerGrid.Rows.Count - 1, 14)) - (Common_Func.MyNVL(Me.Init_Cash.Text) + Common_Func.MyNVL(Me.TMIC)) < 0 Then
@@ -387,18 +387,18 @@ Public Class FRM_Analyzer
 
         ' Simple return is profit per 1% of Init_Cash, rounded to a whole percent, so 500 on 10000
         ' gives 5 %.
-        Me.Val = Math.Round((Common_Func.MyNVL(Me.AnalyzerGrid(Me.AnalyzerGrid.Rows.Count - 1, 14)) - (Common_Func.MyNVL(Me.Init_Cash.Text) + Common_Func.MyNVL(Me.TMIC))) / (Common_Func.MyNVL(Me.Init_Cash.Text) / 100), 0)
-        If Me.Val < 0 Then
-            AimSR = "(" & Me.Val * -1 & ") %"
+        Me.SimpleReturn = Math.Round((Common_Func.MyNVL(Me.AnalyzerGrid(Me.AnalyzerGrid.Rows.Count - 1, 14)) - (Common_Func.MyNVL(Me.Init_Cash.Text) + Common_Func.MyNVL(Me.TMIC))) / (Common_Func.MyNVL(Me.Init_Cash.Text) / 100), 0)
+        If Me.SimpleReturn < 0 Then
+            AimSR = "(" & Me.SimpleReturn * -1 & ") %"
         Else
-            AimSR = Convert.ToString(Me.Val) & " %"
+            AimSR = Convert.ToString(Me.SimpleReturn) & " %"
         End If
-        Me.Val = 0
-        Me.Val = Math.Round((Common_Func.MyNVL(Me.AnalyzerGrid(Me.AnalyzerGrid.Rows.Count - 1, 15)) - Common_Func.MyNVL(Me.Init_Cash.Text)) / (Common_Func.MyNVL(Me.Init_Cash.Text) / 100), 0)
-        If Me.Val < 0 Then
-            BHISR = "(" & Me.Val * -1 & ") %"
+        Me.SimpleReturn = 0
+        Me.SimpleReturn = Math.Round((Common_Func.MyNVL(Me.AnalyzerGrid(Me.AnalyzerGrid.Rows.Count - 1, 15)) - Common_Func.MyNVL(Me.Init_Cash.Text)) / (Common_Func.MyNVL(Me.Init_Cash.Text) / 100), 0)
+        If Me.SimpleReturn < 0 Then
+            BHISR = "(" & Me.SimpleReturn * -1 & ") %"
         Else
-            BHISR = Convert.ToString(Me.Val) & " %"
+            BHISR = Convert.ToString(Me.SimpleReturn) & " %"
         End If
 
         Me.SummaryBox.Text = "Start Of Period : " & Me.AnalyzerGrid(1, 1) & vbCrLf & _
@@ -435,7 +435,7 @@ Public Class FRM_Analyzer
         BHIPL = ""
         AimSR = ""
         BHISR = ""
-        Val = 0
+        SimpleReturn = 0
     End Sub
 
     Private Sub Btn_Download_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Btn_Download.Click

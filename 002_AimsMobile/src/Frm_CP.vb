@@ -31,7 +31,7 @@ Partial Public Class Frm_CP
     ''' Setting TB4_NoSec to index 0 raises its SelectedIndexChanged, so the form starts with one
     ''' security row shown and the sum box hidden.
     ''' </summary>
-    Private Sub CP_Wizard_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Frm_CP_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         W_TC.SelectedIndex = 0       'Go To Task = 0
         TB4_NoSec.SelectedIndex = 0 '1 Security
         SelCurrency.SelectedIndex = 0
@@ -286,115 +286,115 @@ Partial Public Class Frm_CP
     End Sub
 
     Private Function TP1_Validate() As Boolean
-        Dim som As Boolean = True
+        Dim IsValid As Boolean = True
 
-        Return som
+        Return IsValid
     End Function
     ''' <summary>
     ''' The title is required. A blank description becomes "None" even when the title check fails.
     ''' </summary>
     Private Function TP2_Validate() As Boolean
-        Dim som As Boolean = True
+        Dim IsValid As Boolean = True
         If Trim(TP2_PT.Text).Length = 0 Then
-            som = False : Common_Func.DisplayMessage("Portfolio Name Cannot Be Empty", 2) : TP2_PT.Focus()
+            IsValid = False : Common_Func.DisplayMessage("Portfolio Name Cannot Be Empty", 2) : TP2_PT.Focus()
         End If
         If Trim(TP2_PD.Text).Length = 0 Then TP2_PD.Text = "None"
-        Return som
+        Return IsValid
     End Function
     ''' <summary>
     ''' Initial cash must be numeric and strictly above 100, so 100 itself is refused. Only the
     ''' first failing check shows a message.
     ''' </summary>
     Private Function TP3_Validate() As Boolean
-        Dim som As Boolean = True
+        Dim IsValid As Boolean = True
         If Trim(Init_Cash.Text).Length = 0 Then
-            som = False : Common_Func.DisplayMessage("Initial Invested Cash Cannot Be Empty", 2) : Init_Cash.Focus()
+            IsValid = False : Common_Func.DisplayMessage("Initial Invested Cash Cannot Be Empty", 2) : Init_Cash.Focus()
         ElseIf IsNumeric(Init_Cash.Text) = False Then
-            som = False : Common_Func.DisplayMessage("Initial Invested Cash Must Be Numeric", 2) : Init_Cash.Focus()
+            IsValid = False : Common_Func.DisplayMessage("Initial Invested Cash Must Be Numeric", 2) : Init_Cash.Focus()
         ElseIf IsNumeric(Init_Cash.Text) And (CDbl(Trim(Init_Cash.Text)) <= 100) Then
-            som = False : Common_Func.DisplayMessage("Initial Invested Cash Must Be Greater Then 100 ", 2) : Init_Cash.Focus()
+            IsValid = False : Common_Func.DisplayMessage("Initial Invested Cash Must Be Greater Then 100 ", 2) : Init_Cash.Focus()
         End If
-        Return som
+        Return IsValid
     End Function
     ''' <summary>
     ''' Checks rows 1 to N in order and stops at the first empty symbol or rate not above 0,
     ''' focusing that box. The Case values are Integers compared against the string item.
     ''' </summary>
     Private Function TP4_Validate() As Boolean
-        Dim som As Boolean = True
+        Dim IsValid As Boolean = True
         Select Case TB4_NoSec.SelectedItem
             Case 1
                 If Trim(TB4_SecS1.Text).Length = 0 Then
-                    som = False : Common_Func.DisplayMessage("Security Symbol (1) Cannot Be Empty", 2) : TB4_SecS1.Focus()
+                    IsValid = False : Common_Func.DisplayMessage("Security Symbol (1) Cannot Be Empty", 2) : TB4_SecS1.Focus()
                 ElseIf CDbl(Common_Func.MyNVL(Trim(TB4_SecSR1.Text))) <= 0 Then
-                    som = False : Common_Func.DisplayMessage("Invalid Security Symbol Rate (1)", 2) : TB4_SecSR1.Focus()
+                    IsValid = False : Common_Func.DisplayMessage("Invalid Security Symbol Rate (1)", 2) : TB4_SecSR1.Focus()
                 End If
             Case 2
                 If Trim(TB4_SecS1.Text).Length = 0 Then
-                    som = False : Common_Func.DisplayMessage("Security Symbol (1) Cannot Be Empty", 2) : TB4_SecS1.Focus()
+                    IsValid = False : Common_Func.DisplayMessage("Security Symbol (1) Cannot Be Empty", 2) : TB4_SecS1.Focus()
                 ElseIf CDbl(Common_Func.MyNVL(Trim(TB4_SecSR1.Text))) <= 0 Then
-                    som = False : Common_Func.DisplayMessage("Invalid Security Symbol Rate (1)", 2) : TB4_SecSR1.Focus()
+                    IsValid = False : Common_Func.DisplayMessage("Invalid Security Symbol Rate (1)", 2) : TB4_SecSR1.Focus()
                 ElseIf Trim(TB4_SecS2.Text).Length = 0 Then
-                    som = False : Common_Func.DisplayMessage("Security Symbol (2) Cannot Be Empty", 2) : TB4_SecS2.Focus()
+                    IsValid = False : Common_Func.DisplayMessage("Security Symbol (2) Cannot Be Empty", 2) : TB4_SecS2.Focus()
                 ElseIf CDbl(Common_Func.MyNVL(Trim(TB4_SecSR2.Text))) <= 0 Then
-                    som = False : Common_Func.DisplayMessage("Invalid Security Symbol Rate (2)", 2) : TB4_SecSR2.Focus()
+                    IsValid = False : Common_Func.DisplayMessage("Invalid Security Symbol Rate (2)", 2) : TB4_SecSR2.Focus()
                 End If
             Case 3
                 If Trim(TB4_SecS1.Text).Length = 0 Then
-                    som = False : Common_Func.DisplayMessage("Security Symbol (1) Cannot Be Empty", 2) : TB4_SecS1.Focus()
+                    IsValid = False : Common_Func.DisplayMessage("Security Symbol (1) Cannot Be Empty", 2) : TB4_SecS1.Focus()
                 ElseIf CDbl(Common_Func.MyNVL(Trim(TB4_SecSR1.Text))) <= 0 Then
-                    som = False : Common_Func.DisplayMessage("Invalid Security Symbol Rate (1)", 2) : TB4_SecSR1.Focus()
+                    IsValid = False : Common_Func.DisplayMessage("Invalid Security Symbol Rate (1)", 2) : TB4_SecSR1.Focus()
                 ElseIf Trim(TB4_SecS2.Text).Length = 0 Then
-                    som = False : Common_Func.DisplayMessage("Security Symbol (2) Cannot Be Empty", 2) : TB4_SecS2.Focus()
+                    IsValid = False : Common_Func.DisplayMessage("Security Symbol (2) Cannot Be Empty", 2) : TB4_SecS2.Focus()
                 ElseIf CDbl(Common_Func.MyNVL(Trim(TB4_SecSR2.Text))) <= 0 Then
-                    som = False : Common_Func.DisplayMessage("Invalid Security Symbol Rate (2)", 2) : TB4_SecSR2.Focus()
+                    IsValid = False : Common_Func.DisplayMessage("Invalid Security Symbol Rate (2)", 2) : TB4_SecSR2.Focus()
                 ElseIf Trim(TB4_SecS3.Text).Length = 0 Then
-                    som = False : Common_Func.DisplayMessage("Security Symbol (3) Cannot Be Empty", 2) : TB4_SecS3.Focus()
+                    IsValid = False : Common_Func.DisplayMessage("Security Symbol (3) Cannot Be Empty", 2) : TB4_SecS3.Focus()
                 ElseIf CDbl(Common_Func.MyNVL(Trim(TB4_SecSR3.Text))) <= 0 Then
-                    som = False : Common_Func.DisplayMessage("Invalid Security Symbol Rate (3)", 2) : TB4_SecSR3.Focus()
+                    IsValid = False : Common_Func.DisplayMessage("Invalid Security Symbol Rate (3)", 2) : TB4_SecSR3.Focus()
                 End If
             Case 4
                 If Trim(TB4_SecS1.Text).Length = 0 Then
-                    som = False : Common_Func.DisplayMessage("Security Symbol (1) Cannot Be Empty", 2) : TB4_SecS1.Focus()
+                    IsValid = False : Common_Func.DisplayMessage("Security Symbol (1) Cannot Be Empty", 2) : TB4_SecS1.Focus()
                 ElseIf CDbl(Common_Func.MyNVL(Trim(TB4_SecSR1.Text))) <= 0 Then
-                    som = False : Common_Func.DisplayMessage("Invalid Security Symbol Rate (1)", 2) : TB4_SecSR1.Focus()
+                    IsValid = False : Common_Func.DisplayMessage("Invalid Security Symbol Rate (1)", 2) : TB4_SecSR1.Focus()
                 ElseIf Trim(TB4_SecS2.Text).Length = 0 Then
-                    som = False : Common_Func.DisplayMessage("Security Symbol (2) Cannot Be Empty", 2) : TB4_SecS2.Focus()
+                    IsValid = False : Common_Func.DisplayMessage("Security Symbol (2) Cannot Be Empty", 2) : TB4_SecS2.Focus()
                 ElseIf CDbl(Common_Func.MyNVL(Trim(TB4_SecSR2.Text))) <= 0 Then
-                    som = False : Common_Func.DisplayMessage("Invalid Security Symbol Rate (2)", 2) : TB4_SecSR2.Focus()
+                    IsValid = False : Common_Func.DisplayMessage("Invalid Security Symbol Rate (2)", 2) : TB4_SecSR2.Focus()
                 ElseIf Trim(TB4_SecS3.Text).Length = 0 Then
-                    som = False : Common_Func.DisplayMessage("Security Symbol (3) Cannot Be Empty", 2) : TB4_SecS3.Focus()
+                    IsValid = False : Common_Func.DisplayMessage("Security Symbol (3) Cannot Be Empty", 2) : TB4_SecS3.Focus()
                 ElseIf CDbl(Common_Func.MyNVL(Trim(TB4_SecSR3.Text))) <= 0 Then
-                    som = False : Common_Func.DisplayMessage("Invalid Security Symbol Rate (3)", 2) : TB4_SecSR3.Focus()
+                    IsValid = False : Common_Func.DisplayMessage("Invalid Security Symbol Rate (3)", 2) : TB4_SecSR3.Focus()
                 ElseIf Trim(TB4_SecS4.Text).Length = 0 Then
-                    som = False : Common_Func.DisplayMessage("Security Symbol (4) Cannot Be Empty", 2) : TB4_SecS4.Focus()
+                    IsValid = False : Common_Func.DisplayMessage("Security Symbol (4) Cannot Be Empty", 2) : TB4_SecS4.Focus()
                 ElseIf CDbl(Common_Func.MyNVL(Trim(TB4_SecSR4.Text))) <= 0 Then
-                    som = False : Common_Func.DisplayMessage("Invalid Security Symbol Rate (4)", 2) : TB4_SecSR4.Focus()
+                    IsValid = False : Common_Func.DisplayMessage("Invalid Security Symbol Rate (4)", 2) : TB4_SecSR4.Focus()
                 End If
             Case 5
                 If Trim(TB4_SecS1.Text).Length = 0 Then
-                    som = False : Common_Func.DisplayMessage("Security Symbol (1) Cannot Be Empty", 2) : TB4_SecS1.Focus()
+                    IsValid = False : Common_Func.DisplayMessage("Security Symbol (1) Cannot Be Empty", 2) : TB4_SecS1.Focus()
                 ElseIf CDbl(Common_Func.MyNVL(Trim(TB4_SecSR1.Text))) <= 0 Then
-                    som = False : Common_Func.DisplayMessage("Invalid Security Symbol Rate (1)", 2) : TB4_SecSR1.Focus()
+                    IsValid = False : Common_Func.DisplayMessage("Invalid Security Symbol Rate (1)", 2) : TB4_SecSR1.Focus()
                 ElseIf Trim(TB4_SecS2.Text).Length = 0 Then
-                    som = False : Common_Func.DisplayMessage("Security Symbol (2) Cannot Be Empty", 2) : TB4_SecS2.Focus()
+                    IsValid = False : Common_Func.DisplayMessage("Security Symbol (2) Cannot Be Empty", 2) : TB4_SecS2.Focus()
                 ElseIf CDbl(Common_Func.MyNVL(Trim(TB4_SecSR2.Text))) <= 0 Then
-                    som = False : Common_Func.DisplayMessage("Invalid Security Symbol Rate (2)", 2) : TB4_SecSR2.Focus()
+                    IsValid = False : Common_Func.DisplayMessage("Invalid Security Symbol Rate (2)", 2) : TB4_SecSR2.Focus()
                 ElseIf Trim(TB4_SecS3.Text).Length = 0 Then
-                    som = False : Common_Func.DisplayMessage("Security Symbol (3) Cannot Be Empty", 2) : TB4_SecS3.Focus()
+                    IsValid = False : Common_Func.DisplayMessage("Security Symbol (3) Cannot Be Empty", 2) : TB4_SecS3.Focus()
                 ElseIf CDbl(Common_Func.MyNVL(Trim(TB4_SecSR3.Text))) <= 0 Then
-                    som = False : Common_Func.DisplayMessage("Invalid Security Symbol Rate (3)", 2) : TB4_SecSR3.Focus()
+                    IsValid = False : Common_Func.DisplayMessage("Invalid Security Symbol Rate (3)", 2) : TB4_SecSR3.Focus()
                 ElseIf Trim(TB4_SecS4.Text).Length = 0 Then
-                    som = False : Common_Func.DisplayMessage("Security Symbol (4) Cannot Be Empty", 2) : TB4_SecS4.Focus()
+                    IsValid = False : Common_Func.DisplayMessage("Security Symbol (4) Cannot Be Empty", 2) : TB4_SecS4.Focus()
                 ElseIf CDbl(Common_Func.MyNVL(Trim(TB4_SecSR4.Text))) <= 0 Then
-                    som = False : Common_Func.DisplayMessage("Invalid Security Symbol Rate (4)", 2) : TB4_SecSR4.Focus()
+                    IsValid = False : Common_Func.DisplayMessage("Invalid Security Symbol Rate (4)", 2) : TB4_SecSR4.Focus()
                 ElseIf Trim(TB4_SecS5.Text).Length = 0 Then
-                    som = False : Common_Func.DisplayMessage("Security Symbol (5) Cannot Be Empty", 2) : TB4_SecS5.Focus()
+                    IsValid = False : Common_Func.DisplayMessage("Security Symbol (5) Cannot Be Empty", 2) : TB4_SecS5.Focus()
                 ElseIf CDbl(Common_Func.MyNVL(Trim(TB4_SecSR5.Text))) <= 0 Then
-                    som = False : Common_Func.DisplayMessage("Invalid Security Symbol Rate (5)", 2) : TB4_SecSR5.Focus()
+                    IsValid = False : Common_Func.DisplayMessage("Invalid Security Symbol Rate (5)", 2) : TB4_SecSR5.Focus()
                 End If
         End Select
-        If som = True Then
+        If IsValid = True Then
 
             ' A blank commission is stored as "0" because Cal_New_Port_Values and DO_Save convert
             ' this text directly and would fail on an empty string. Zero is allowed; negatives are
@@ -402,13 +402,13 @@ Partial Public Class Frm_CP
             If Trim(Brok_Comi.Text).Length = 0 Then
                 Brok_Comi.Text = "0"
             ElseIf IsNumeric(Trim(Brok_Comi.Text)) = False Then
-                som = False : Common_Func.DisplayMessage("Brooker commision must be numeric", 2) : Brok_Comi.Focus()
+                IsValid = False : Common_Func.DisplayMessage("Brooker commision must be numeric", 2) : Brok_Comi.Focus()
             ElseIf CDbl(Trim(Brok_Comi.Text)) < 0 Then
-                som = False : Common_Func.DisplayMessage("Brooker commision cannot be negative", 2) : Brok_Comi.Focus()
+                IsValid = False : Common_Func.DisplayMessage("Brooker commision cannot be negative", 2) : Brok_Comi.Focus()
             End If
         End If
 
-        Return som
+        Return IsValid
     End Function
     ''' <summary>
     ''' Works out the opening position from the current inputs and shows it on the Finish tab. It
@@ -707,7 +707,7 @@ Partial Public Class Frm_CP
 
         Catch ex As Exception
             ' Any failure shows the message and leaves the wizard open on the Finish tab.
-            Common_Func.DisplayMessage("Aim's Internal Error As : " & ex.Message, 1)
+            Common_Func.DisplayMessage("Aim's Internal Error As : " & ex.Message, Common_Func.enMessage.ErrorMsg)
         End Try
     End Sub
     Private Sub FrmMnuCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FrmMnuCancel.Click
@@ -789,7 +789,7 @@ Partial Public Class Frm_CP
             End If
             Return Get_Ticker_Rate
         Catch ex As Exception
-            Common_Func.DisplayMessage("Aim's Internet Error : " & ex.Message, 1)
+            Common_Func.DisplayMessage("Aim's Internet Error : " & ex.Message, Common_Func.enMessage.ErrorMsg)
             Get_Ticker_Rate = 0
         End Try
 

@@ -115,7 +115,7 @@ Public Class Frm_Exp_Imp
 
     End Sub
 
-    Private Sub Frm_ExpImp_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Frm_Exp_Imp_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim I As Integer = 0
         Exp_Tab.SelectedIndex = 0
 

@@ -302,7 +302,7 @@ Partial Public Class Frm_PV
         End Select
     End Sub
 
-    Private Sub TP1_Sel_Port_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TP1_P_Name.SelectedIndexChanged
+    Private Sub TP1_P_Name_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TP1_P_Name.SelectedIndexChanged
         ' The ID list is kept on the same index as the name list, so both lists must be in the
         ' same order. It must be set before P_Changes, which filters on TP1_P_ID.SelectedItem.
         TP1_P_ID.SelectedIndex = TP1_P_Name.SelectedIndex

@@ -233,13 +233,13 @@ Partial Public Class Frm_PV
                 ' the first "<big><b>" and the next "</b></big>". If the marker is missing, the
                 ' slice is not a number, the conversion throws and the catch returns 0. The page
                 ' writes the rate with a dot, whatever the device's culture.
-                Dim tt1 As Int32 = InStr(1, Str, "<big><b>")
-                Dim tt2 As Int32 = InStr(tt1 + 8, Str, "</b></big>")
-                Str = Mid(Str, tt1 + 8, (tt2 - tt1) - 8)
+                Dim index_start As Int32 = InStr(1, Str, "<big><b>")
+                Dim index_end As Int32 = InStr(index_start + 8, Str, "</b></big>")
+                Str = Mid(Str, index_start + 8, (index_end - index_start) - 8)
                 Return Convert.ToDouble(Str, Globalization.CultureInfo.InvariantCulture)
             End If
         Catch exc As Exception
-            Common_Func.DisplayMessage("Aim's Internet Error : " & exc.Message, 1)
+            Common_Func.DisplayMessage("Aim's Internet Error : " & exc.Message, Common_Func.enMessage.ErrorMsg)
             Return 0
         End Try
     End Function

@@ -25,7 +25,7 @@ Public Class MainFrm
         ' MsgBox blocks until dismissed, so the data files are checked only after the greeting
         ' closes.
         MsgBox("Welcome to Aimotionless Investment Manager (AIM)")
-        ValidateXMLDateFiles()
+        ValidateXMLDataFiles()
     End Sub
     Private Sub MnuExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MnuExit.Click
         ' The designer hides the control box and minimize box, so this menu item is the way out of
@@ -70,7 +70,7 @@ Public Class MainFrm
     ''' content is damaged. The order matters: each schema template must be written before the data
     ''' file that reads it.
     ''' </summary>
-    Private Sub ValidateXMLDateFiles()
+    Private Sub ValidateXMLDataFiles()
         'create data directory in case not created
 
         If Not Directory.Exists(fullAppPath & "\Data\") Then
