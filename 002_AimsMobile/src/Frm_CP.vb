@@ -235,7 +235,6 @@ Partial Public Class Frm_CP
     ''' Fills the rate box of row Sec_index from the quote download.
     ''' </summary>
     Private Sub Btn_Internet_Rate_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Btn_Internet_Rate.Click
-        Dim Reply As Boolean = True
         Select Case Sec_index
             Case 1
                 If Trim(TB4_SecS1.Text).Length <> 0 Then

@@ -120,7 +120,6 @@ Public Class Frm_Exp_Imp
         Exp_Tab.SelectedIndex = 0
 
         Dim USR_Set As New DataSet
-        Dim USR_DView As New DataView
 
         USR_Set.ReadXml(fullAppPath + "\Data\USR_P_Data.xml")
 

@@ -357,7 +357,6 @@ Partial Public Class Frm_PV
 
     Private Sub Btn_Internet_Rate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Btn_Internet_Rate.Click
 
-        Dim Can_Proceed As Boolean = True
         ' Sec_Index stays 0 until a price box has had focus, and with 0 the click does nothing.
         Select Case Sec_Index
             Case 1

@@ -190,7 +190,6 @@ Partial Public Class Frm_PV
     Private Sub Frm_PV_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         W_TC.SelectedIndex = 0
         Dim DS As New DataSet
-        Dim DV As New DataView
         ds.ReadXml(fullAppPath & "\Data\USR_P_Data.xml")
         ' Names and IDs are added in the same order, so index i in one combo box matches index i
         ' in the other.
