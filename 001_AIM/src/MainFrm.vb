@@ -39,7 +39,6 @@ Public Class MainFrm
     End Sub
 
     Private Sub mnuWindow_Popup(ByVal sender As Object, ByVal e As System.EventArgs)
-        Dim Bool As Boolean = (MdiChildren.Length > 0)
     End Sub 'mnuWindow_Popup
 
     Private Sub MainFrm_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
