@@ -142,19 +142,19 @@ Public Class MainFrm
         '*************************
         ' Create child nodes
         '*************************
-        Dim xoptiona As XmlElement = xdoc.CreateElement("Portfolio")
-        Dim xoptionaChile_PID As XmlElement = xdoc.CreateElement("Portfolio_ID")
-        Dim xoptionaChile_PI_DT As XmlElement = xdoc.CreateElement("Portfolio_DT")
-        Dim xoptionaChile_PI_Name As XmlElement = xdoc.CreateElement("Portfolio_Name")
-        Dim xoptionaChile_PI_SID As XmlElement = xdoc.CreateElement("Portfolio_Security")
-        Dim xoptionaChile_PI_Cash As XmlElement = xdoc.CreateElement("Portfolio_I_Cash")
-        Dim xoptionaChile_PI_STR As XmlElement = xdoc.CreateElement("Portfolio_STK_Rate")
-        Dim xoptionaChile_PI_CMSN As XmlElement = xdoc.CreateElement("Portfolio_Commision")
-        Dim xoptionaChile_PI_MODE As XmlElement = xdoc.CreateElement("Portfolio_Mode")
-        Dim xoptionaChile_PI_DESCRIPTION As XmlElement = xdoc.CreateElement("Portfolio_Description")
-        Dim xoptionaChile_PI_Currency As XmlElement = xdoc.CreateElement("Portfolio_Currency")
-        Dim xoptionaChile_PI_AutoInvest As XmlElement = xdoc.CreateElement("Portfolio_Auto_Invest")
-        Dim xoptionaChile_Pg1_daily_Detail As XmlElement = xdoc.CreateElement("Portfolio_Details")
+        Dim xRecord As XmlElement = xdoc.CreateElement("Portfolio")
+        Dim xChild_PID As XmlElement = xdoc.CreateElement("Portfolio_ID")
+        Dim xChild_PI_DT As XmlElement = xdoc.CreateElement("Portfolio_DT")
+        Dim xChild_PI_Name As XmlElement = xdoc.CreateElement("Portfolio_Name")
+        Dim xChild_PI_SID As XmlElement = xdoc.CreateElement("Portfolio_Security")
+        Dim xChild_PI_Cash As XmlElement = xdoc.CreateElement("Portfolio_I_Cash")
+        Dim xChild_PI_STR As XmlElement = xdoc.CreateElement("Portfolio_STK_Rate")
+        Dim xChild_PI_CMSN As XmlElement = xdoc.CreateElement("Portfolio_Commision")
+        Dim xChild_PI_MODE As XmlElement = xdoc.CreateElement("Portfolio_Mode")
+        Dim xChild_PI_DESCRIPTION As XmlElement = xdoc.CreateElement("Portfolio_Description")
+        Dim xChild_PI_Currency As XmlElement = xdoc.CreateElement("Portfolio_Currency")
+        Dim xChild_PI_AutoInvest As XmlElement = xdoc.CreateElement("Portfolio_Auto_Invest")
+        Dim xChild_Pg1_daily_Detail As XmlElement = xdoc.CreateElement("Portfolio_Details")
         Dim Pg_P1_ID As XmlElement = xdoc.CreateElement("Portfolio_ID")
         Dim Pg_Secrty_P1_ID As XmlElement = xdoc.CreateElement("Portfolio_Security_ID")
         Dim Pg_Secrty_P1_DT As XmlElement = xdoc.CreateElement("Portfolio_Security_DT")
@@ -170,46 +170,46 @@ Public Class MainFrm
         xdoc.InsertAfter(xcom, xdec)
         xdoc.InsertAfter(xroot, xcom)
 
-        xroot.AppendChild(xoptiona)
-        xoptiona.AppendChild(xoptionaChile_PID)
-        xoptiona.AppendChild(xoptionaChile_PI_DT)
-        xoptiona.AppendChild(xoptionaChile_PI_Name)
-        xoptiona.AppendChild(xoptionaChile_PI_SID)
-        xoptiona.AppendChild(xoptionaChile_PI_Cash)
-        xoptiona.AppendChild(xoptionaChile_PI_STR)
-        xoptiona.AppendChild(xoptionaChile_PI_CMSN)
-        xoptiona.AppendChild(xoptionaChile_PI_MODE)
-        xoptiona.AppendChild(xoptionaChile_PI_DESCRIPTION)
-        xoptiona.AppendChild(xoptionaChile_PI_Currency)
-        xoptiona.AppendChild(xoptionaChile_PI_AutoInvest)
+        xroot.AppendChild(xRecord)
+        xRecord.AppendChild(xChild_PID)
+        xRecord.AppendChild(xChild_PI_DT)
+        xRecord.AppendChild(xChild_PI_Name)
+        xRecord.AppendChild(xChild_PI_SID)
+        xRecord.AppendChild(xChild_PI_Cash)
+        xRecord.AppendChild(xChild_PI_STR)
+        xRecord.AppendChild(xChild_PI_CMSN)
+        xRecord.AppendChild(xChild_PI_MODE)
+        xRecord.AppendChild(xChild_PI_DESCRIPTION)
+        xRecord.AppendChild(xChild_PI_Currency)
+        xRecord.AppendChild(xChild_PI_AutoInvest)
 
-        xroot.AppendChild(xoptionaChile_Pg1_daily_Detail)
-        xoptionaChile_Pg1_daily_Detail.AppendChild(Pg_P1_ID)
-        xoptionaChile_Pg1_daily_Detail.AppendChild(Pg_Secrty_P1_ID)
-        xoptionaChile_Pg1_daily_Detail.AppendChild(Pg_Secrty_P1_DT)
-        xoptionaChile_Pg1_daily_Detail.AppendChild(Pg_Secrty_P1_name)
-        xoptionaChile_Pg1_daily_Detail.AppendChild(Pg_Secrty_P1_RATE)
+        xroot.AppendChild(xChild_Pg1_daily_Detail)
+        xChild_Pg1_daily_Detail.AppendChild(Pg_P1_ID)
+        xChild_Pg1_daily_Detail.AppendChild(Pg_Secrty_P1_ID)
+        xChild_Pg1_daily_Detail.AppendChild(Pg_Secrty_P1_DT)
+        xChild_Pg1_daily_Detail.AppendChild(Pg_Secrty_P1_name)
+        xChild_Pg1_daily_Detail.AppendChild(Pg_Secrty_P1_RATE)
 
 
         'insert values
-        xoptionaChile_PID.InnerText = "1"
+        xChild_PID.InnerText = "1"
         ' Uses the full month name in the current culture. The data files built below use the
         ' abbreviated "dd-MMM-yyyy" form, so any code reading dates must accept both.
-        xoptionaChile_PI_DT.InnerText = Format(Now, "dd-MMMM-yyyy")
-        xoptionaChile_PI_Name.InnerText = "Robert Lichello's Model"
-        xoptionaChile_PI_SID.InnerText = "1"
-        xoptionaChile_PI_Cash.InnerText = "10000"
-        xoptionaChile_PI_STR.InnerText = "10"
-        xoptionaChile_PI_CMSN.InnerText = "0"
-        xoptionaChile_PI_MODE.InnerText = "1"
-        xoptionaChile_PI_DESCRIPTION.InnerText = "Aims Demo Portfolio"
-        xoptionaChile_PI_Currency.InnerText = "US Dollars.USD"
-        xoptionaChile_PI_AutoInvest.InnerText = "0"
+        xChild_PI_DT.InnerText = Format(Now, "dd-MMMM-yyyy")
+        xChild_PI_Name.InnerText = "Robert Lichello's Model"
+        xChild_PI_SID.InnerText = "1"
+        xChild_PI_Cash.InnerText = "10000"
+        xChild_PI_STR.InnerText = "10"
+        xChild_PI_CMSN.InnerText = "0"
+        xChild_PI_MODE.InnerText = "1"
+        xChild_PI_DESCRIPTION.InnerText = "Aims Demo Portfolio"
+        xChild_PI_Currency.InnerText = "US Dollars.USD"
+        xChild_PI_AutoInvest.InnerText = "0"
 
         Pg_P1_ID.InnerText = "1"
         Pg_Secrty_P1_ID.InnerText = "1"
         ' Copied from the portfolio date, so the two dates always match.
-        Pg_Secrty_P1_DT.InnerText = xoptionaChile_PI_DT.InnerText
+        Pg_Secrty_P1_DT.InnerText = xChild_PI_DT.InnerText
         Pg_Secrty_P1_name.InnerText = "RLM"
         Pg_Secrty_P1_RATE.InnerText = "10"
 
@@ -234,29 +234,29 @@ Public Class MainFrm
         '*************************
         ' Create child nodes
         '*************************
-        Dim xoptiona As XmlElement = xdoc.CreateElement("PORTFOLIO_GRAPH")
-        Dim xoptionaChile_PGID As XmlElement = xdoc.CreateElement("PORTFOLIO_ID")
-        Dim xoptionaChile_PGSN As XmlElement = xdoc.CreateElement("SN")
-        Dim xoptionaChile_PG_T_ID As XmlElement = xdoc.CreateElement("TRANS_ID")
-        Dim xoptionaChile_PG_T_DT As XmlElement = xdoc.CreateElement("TRANS_DT")
-        Dim xoptionaChile_PG_S_RT As XmlElement = xdoc.CreateElement("TRANS_RATE")
-        Dim xoptionaChile_PG_STK_V As XmlElement = xdoc.CreateElement("STK_VALUE")
-        Dim xoptionaChile_PG_SAFE As XmlElement = xdoc.CreateElement("SAFE")
-        Dim xoptionaChile_PG_SHR_O As XmlElement = xdoc.CreateElement("SHR_OWNED")
-        Dim xoptionaChile_PG_SHR_B_O As XmlElement = xdoc.CreateElement("SHR_BOT")
-        Dim xoptionaChile_PG_SHR_S_O As XmlElement = xdoc.CreateElement("SHR_SOLD")
-        Dim xoptionaChile_PG_CASH As XmlElement = xdoc.CreateElement("CASH")
-        Dim xoptionaChile_PG_PVC As XmlElement = xdoc.CreateElement("PORTFOLIO_CONTROL")
-        Dim xoptionaChile_PG_SELL_BUY As XmlElement = xdoc.CreateElement("BUY_SELL_HOLD")
-        Dim xoptionaChile_PG_ADVICE As XmlElement = xdoc.CreateElement("ADVICE")
-        Dim xoptionaChile_PG_MO As XmlElement = xdoc.CreateElement("MRKT_ORDER")
-        Dim xoptionaChile_PG_MOB As XmlElement = xdoc.CreateElement("MRKT_ORDER_BELOW")
-        Dim xoptionaChile_PG_PV As XmlElement = xdoc.CreateElement("PORTFOLIO_VALUE")
-        Dim xoptionaChile_PG_BI As XmlElement = xdoc.CreateElement("BANK_INTREST")
-        Dim xoptionaChile_PG_C As XmlElement = xdoc.CreateElement("COMMISION")
-        Dim xoptionaChile_LSI_PV As XmlElement = xdoc.CreateElement("LSI_PORTFOLIO_VALUE")
-        Dim xoptionaChile_PG_PVCW As XmlElement = xdoc.CreateElement("PORTFOLIO_Cash_Withdraw")
-        Dim xoptionaChile_PG_AMIC As XmlElement = xdoc.CreateElement("Aim_More_Cash")
+        Dim xRecord As XmlElement = xdoc.CreateElement("PORTFOLIO_GRAPH")
+        Dim xChild_PGID As XmlElement = xdoc.CreateElement("PORTFOLIO_ID")
+        Dim xChild_PGSN As XmlElement = xdoc.CreateElement("SN")
+        Dim xChild_PG_T_ID As XmlElement = xdoc.CreateElement("TRANS_ID")
+        Dim xChild_PG_T_DT As XmlElement = xdoc.CreateElement("TRANS_DT")
+        Dim xChild_PG_S_RT As XmlElement = xdoc.CreateElement("TRANS_RATE")
+        Dim xChild_PG_STK_V As XmlElement = xdoc.CreateElement("STK_VALUE")
+        Dim xChild_PG_SAFE As XmlElement = xdoc.CreateElement("SAFE")
+        Dim xChild_PG_SHR_O As XmlElement = xdoc.CreateElement("SHR_OWNED")
+        Dim xChild_PG_SHR_B_O As XmlElement = xdoc.CreateElement("SHR_BOT")
+        Dim xChild_PG_SHR_S_O As XmlElement = xdoc.CreateElement("SHR_SOLD")
+        Dim xChild_PG_CASH As XmlElement = xdoc.CreateElement("CASH")
+        Dim xChild_PG_PVC As XmlElement = xdoc.CreateElement("PORTFOLIO_CONTROL")
+        Dim xChild_PG_SELL_BUY As XmlElement = xdoc.CreateElement("BUY_SELL_HOLD")
+        Dim xChild_PG_ADVICE As XmlElement = xdoc.CreateElement("ADVICE")
+        Dim xChild_PG_MO As XmlElement = xdoc.CreateElement("MRKT_ORDER")
+        Dim xChild_PG_MOB As XmlElement = xdoc.CreateElement("MRKT_ORDER_BELOW")
+        Dim xChild_PG_PV As XmlElement = xdoc.CreateElement("PORTFOLIO_VALUE")
+        Dim xChild_PG_BI As XmlElement = xdoc.CreateElement("BANK_INTREST")
+        Dim xChild_PG_C As XmlElement = xdoc.CreateElement("COMMISION")
+        Dim xChild_LSI_PV As XmlElement = xdoc.CreateElement("LSI_PORTFOLIO_VALUE")
+        Dim xChild_PG_PVCW As XmlElement = xdoc.CreateElement("PORTFOLIO_Cash_Withdraw")
+        Dim xChild_PG_AMIC As XmlElement = xdoc.CreateElement("Aim_More_Cash")
 
         '*************************
         ' Assemble the tree
@@ -264,53 +264,53 @@ Public Class MainFrm
         xdoc.InsertBefore(xdec, xdoc.DocumentElement)
         xdoc.InsertAfter(xcom, xdec)
         xdoc.InsertAfter(xroot, xcom)
-        xroot.AppendChild(xoptiona)
+        xroot.AppendChild(xRecord)
 
-        xoptiona.AppendChild(xoptionaChile_PGID)
-        xoptiona.AppendChild(xoptionaChile_PGSN)
-        xoptiona.AppendChild(xoptionaChile_PG_T_ID)
-        xoptiona.AppendChild(xoptionaChile_PG_T_DT)
-        xoptiona.AppendChild(xoptionaChile_PG_S_RT)
-        xoptiona.AppendChild(xoptionaChile_PG_STK_V)
-        xoptiona.AppendChild(xoptionaChile_PG_SAFE)
-        xoptiona.AppendChild(xoptionaChile_PG_SHR_O)
-        xoptiona.AppendChild(xoptionaChile_PG_SHR_B_O)
-        xoptiona.AppendChild(xoptionaChile_PG_SHR_S_O)
-        xoptiona.AppendChild(xoptionaChile_PG_CASH)
-        xoptiona.AppendChild(xoptionaChile_PG_PVC)
-        xoptiona.AppendChild(xoptionaChile_PG_SELL_BUY)
-        xoptiona.AppendChild(xoptionaChile_PG_ADVICE)
-        xoptiona.AppendChild(xoptionaChile_PG_MO)
-        xoptiona.AppendChild(xoptionaChile_PG_MOB)
-        xoptiona.AppendChild(xoptionaChile_PG_PV)
-        xoptiona.AppendChild(xoptionaChile_PG_BI)
-        xoptiona.AppendChild(xoptionaChile_PG_C)
-        xoptiona.AppendChild(xoptionaChile_LSI_PV)
-        xoptiona.AppendChild(xoptionaChile_PG_PVCW)
-        xoptiona.AppendChild(xoptionaChile_PG_AMIC)
+        xRecord.AppendChild(xChild_PGID)
+        xRecord.AppendChild(xChild_PGSN)
+        xRecord.AppendChild(xChild_PG_T_ID)
+        xRecord.AppendChild(xChild_PG_T_DT)
+        xRecord.AppendChild(xChild_PG_S_RT)
+        xRecord.AppendChild(xChild_PG_STK_V)
+        xRecord.AppendChild(xChild_PG_SAFE)
+        xRecord.AppendChild(xChild_PG_SHR_O)
+        xRecord.AppendChild(xChild_PG_SHR_B_O)
+        xRecord.AppendChild(xChild_PG_SHR_S_O)
+        xRecord.AppendChild(xChild_PG_CASH)
+        xRecord.AppendChild(xChild_PG_PVC)
+        xRecord.AppendChild(xChild_PG_SELL_BUY)
+        xRecord.AppendChild(xChild_PG_ADVICE)
+        xRecord.AppendChild(xChild_PG_MO)
+        xRecord.AppendChild(xChild_PG_MOB)
+        xRecord.AppendChild(xChild_PG_PV)
+        xRecord.AppendChild(xChild_PG_BI)
+        xRecord.AppendChild(xChild_PG_C)
+        xRecord.AppendChild(xChild_LSI_PV)
+        xRecord.AppendChild(xChild_PG_PVCW)
+        xRecord.AppendChild(xChild_PG_AMIC)
         'insert values
-        xoptionaChile_PGID.InnerText = ""
-        xoptionaChile_PGSN.InnerText = ""
-        xoptionaChile_PG_T_ID.InnerText = ""
-        xoptionaChile_PG_T_DT.InnerText = ""
-        xoptionaChile_PG_S_RT.InnerText = ""
-        xoptionaChile_PG_STK_V.InnerText = ""
-        xoptionaChile_PG_SAFE.InnerText = ""
-        xoptionaChile_PG_SHR_O.InnerText = ""
-        xoptionaChile_PG_SHR_B_O.InnerText = ""
-        xoptionaChile_PG_SHR_S_O.InnerText = ""
-        xoptionaChile_PG_CASH.InnerText = ""
-        xoptionaChile_PG_PVC.InnerText = ""
-        xoptionaChile_PG_SELL_BUY.InnerText = ""
-        xoptionaChile_PG_ADVICE.InnerText = ""
-        xoptionaChile_PG_MO.InnerText = ""
-        xoptionaChile_PG_MOB.InnerText = ""
-        xoptionaChile_PG_PV.InnerText = ""
-        xoptionaChile_PG_BI.InnerText = ""
-        xoptionaChile_PG_C.InnerText = ""
-        xoptionaChile_LSI_PV.InnerText = ""
-        xoptionaChile_PG_PVCW.InnerText = ""
-        xoptionaChile_PG_AMIC.InnerText = ""
+        xChild_PGID.InnerText = ""
+        xChild_PGSN.InnerText = ""
+        xChild_PG_T_ID.InnerText = ""
+        xChild_PG_T_DT.InnerText = ""
+        xChild_PG_S_RT.InnerText = ""
+        xChild_PG_STK_V.InnerText = ""
+        xChild_PG_SAFE.InnerText = ""
+        xChild_PG_SHR_O.InnerText = ""
+        xChild_PG_SHR_B_O.InnerText = ""
+        xChild_PG_SHR_S_O.InnerText = ""
+        xChild_PG_CASH.InnerText = ""
+        xChild_PG_PVC.InnerText = ""
+        xChild_PG_SELL_BUY.InnerText = ""
+        xChild_PG_ADVICE.InnerText = ""
+        xChild_PG_MO.InnerText = ""
+        xChild_PG_MOB.InnerText = ""
+        xChild_PG_PV.InnerText = ""
+        xChild_PG_BI.InnerText = ""
+        xChild_PG_C.InnerText = ""
+        xChild_LSI_PV.InnerText = ""
+        xChild_PG_PVCW.InnerText = ""
+        xChild_PG_AMIC.InnerText = ""
 
         xdoc.Save(FilePath)
         xdoc = Nothing
@@ -333,23 +333,23 @@ Public Class MainFrm
         '*************************
         ' Create child nodes
         '*************************
-        Dim xoptiona As XmlElement = xdoc.CreateElement("PORTFOLIO_TRANS")
-        Dim xoptionaChile_PPID As XmlElement = xdoc.CreateElement("PORTFOLIO_ID")
-        Dim xoptionaChile_PT_ID As XmlElement = xdoc.CreateElement("TRANS_ID")
-        Dim xoptionaChile_PT_R As XmlElement = xdoc.CreateElement("TRANS_RATE")
-        Dim xoptionaChile_PT_CMSN As XmlElement = xdoc.CreateElement("TR_COMMISION")
-        Dim xoptionaChile_PT_ADDC As XmlElement = xdoc.CreateElement("TR_ADD_CASH")
-        Dim xoptionaChile_PT_WDRWC As XmlElement = xdoc.CreateElement("TR_Withdraw_CASH")
-        Dim xoptionaChile_PT_ATINV As XmlElement = xdoc.CreateElement("TR_Auto_Invest")
-        Dim xoptionaChile_PT_PMOWC As XmlElement = xdoc.CreateElement("TR_More_Invested_Cash")
+        Dim xRecord As XmlElement = xdoc.CreateElement("PORTFOLIO_TRANS")
+        Dim xChild_PPID As XmlElement = xdoc.CreateElement("PORTFOLIO_ID")
+        Dim xChild_PT_ID As XmlElement = xdoc.CreateElement("TRANS_ID")
+        Dim xChild_PT_R As XmlElement = xdoc.CreateElement("TRANS_RATE")
+        Dim xChild_PT_CMSN As XmlElement = xdoc.CreateElement("TR_COMMISION")
+        Dim xChild_PT_ADDC As XmlElement = xdoc.CreateElement("TR_ADD_CASH")
+        Dim xChild_PT_WDRWC As XmlElement = xdoc.CreateElement("TR_Withdraw_CASH")
+        Dim xChild_PT_ATINV As XmlElement = xdoc.CreateElement("TR_Auto_Invest")
+        Dim xChild_PT_PMOWC As XmlElement = xdoc.CreateElement("TR_More_Invested_Cash")
         'Create transaction Details
-        Dim xoptiono As XmlElement = xdoc.CreateElement("PORTFOLIO_TRANS_DETAIL")
-        Dim xoptionaChile_PPID_PTII As XmlElement = xdoc.CreateElement("PORTFOLIO_ID")
-        Dim xoptionaChile_PTI_ID As XmlElement = xdoc.CreateElement("TRANS_ID")
-        Dim xoptionaChile_T_DT As XmlElement = xdoc.CreateElement("TRANS_DT")
-        Dim xoptionaChile_T_SIDt As XmlElement = xdoc.CreateElement("SYMBOL_ID")
-        Dim xoptionaChile_T_Sname As XmlElement = xdoc.CreateElement("SYMBOL_NAME")
-        Dim xoptionaChile_T_Srate As XmlElement = xdoc.CreateElement("SYMBOL_RATE")
+        Dim xDetail As XmlElement = xdoc.CreateElement("PORTFOLIO_TRANS_DETAIL")
+        Dim xChild_PPID_PTII As XmlElement = xdoc.CreateElement("PORTFOLIO_ID")
+        Dim xChild_PTI_ID As XmlElement = xdoc.CreateElement("TRANS_ID")
+        Dim xChild_T_DT As XmlElement = xdoc.CreateElement("TRANS_DT")
+        Dim xChild_T_SIDt As XmlElement = xdoc.CreateElement("SYMBOL_ID")
+        Dim xChild_T_Sname As XmlElement = xdoc.CreateElement("SYMBOL_NAME")
+        Dim xChild_T_Srate As XmlElement = xdoc.CreateElement("SYMBOL_RATE")
         '*************************
         ' Assemble the tree
         '*************************
@@ -357,26 +357,26 @@ Public Class MainFrm
         xdoc.InsertAfter(xcom, xdec)
         xdoc.InsertAfter(xroot, xcom)
 
-        xroot.AppendChild(xoptiona)
-        xoptiona.AppendChild(xoptionaChile_PPID)
-        xoptiona.AppendChild(xoptionaChile_PT_ID)
-        xoptiona.AppendChild(xoptionaChile_PT_R)
-        xoptiona.AppendChild(xoptionaChile_PT_CMSN)
-        xoptiona.AppendChild(xoptionaChile_PT_ADDC)
-        xoptiona.AppendChild(xoptionaChile_PT_WDRWC)
-        xoptiona.AppendChild(xoptionaChile_PT_ATINV)
-        xoptiona.AppendChild(xoptionaChile_PT_PMOWC)
+        xroot.AppendChild(xRecord)
+        xRecord.AppendChild(xChild_PPID)
+        xRecord.AppendChild(xChild_PT_ID)
+        xRecord.AppendChild(xChild_PT_R)
+        xRecord.AppendChild(xChild_PT_CMSN)
+        xRecord.AppendChild(xChild_PT_ADDC)
+        xRecord.AppendChild(xChild_PT_WDRWC)
+        xRecord.AppendChild(xChild_PT_ATINV)
+        xRecord.AppendChild(xChild_PT_PMOWC)
 
         '*************************
         ' create transaction detail
         '*************************
-        xroot.AppendChild(xoptiono)
-        xoptiono.AppendChild(xoptionaChile_PPID_PTII)
-        xoptiono.AppendChild(xoptionaChile_PTI_ID)
-        xoptiono.AppendChild(xoptionaChile_T_DT)
-        xoptiono.AppendChild(xoptionaChile_T_SIDt)
-        xoptiono.AppendChild(xoptionaChile_T_Sname)
-        xoptiono.AppendChild(xoptionaChile_T_Srate)
+        xroot.AppendChild(xDetail)
+        xDetail.AppendChild(xChild_PPID_PTII)
+        xDetail.AppendChild(xChild_PTI_ID)
+        xDetail.AppendChild(xChild_T_DT)
+        xDetail.AppendChild(xChild_T_SIDt)
+        xDetail.AppendChild(xChild_T_Sname)
+        xDetail.AppendChild(xChild_T_Srate)
         xdoc.Save(FilePath)
         xdoc = Nothing
     End Sub
