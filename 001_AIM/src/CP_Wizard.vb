@@ -362,9 +362,11 @@ Public Class CP_Wizard
                 ' Rates are stored to two decimals, so the sum and saved rates use the rounded
                 ' value.
                 _Row.Item("Rate") = Math.Round(Convert.ToDecimal(Trim(TB4_SecSR1.Text)), 2)
+                ' Unbound while the row goes in: Mono's DataGrid, bound to an empty table, fails
+                ' inside on the first row and then ignores every change of its current cell.
+                CPGrid.DataSource = Nothing
                 CPGridTbl.Rows.Add(_Row)
-                ' Bound again: Mono's read-only DataGrid loses track of a table that was empty.
-                CPGrid.DataSource = Nothing : CPGrid.DataSource = CPGridTbl
+                CPGrid.DataSource = CPGridTbl
                 CPGrid.Select(CPGridTbl.Rows.Count - 1)
                 TP4ToTSec.Text = "Total Securities : " & CPGridTbl.Rows.Count()
                 'Align Remove
@@ -424,6 +426,11 @@ Public Class CP_Wizard
         'Delete Row
         If CPGridTbl.Rows.Count <> 0 Then
             Dim VIndex As Integer = CPGrid.CurrentCell.RowNumber
+            ' The previous row is made current before the removal: Mono's DataGrid keeps a
+            ' removed current row as its current cell.
+            If VIndex > 0 Then
+                CPGrid.CurrentCell = New DataGridCell(VIndex - 1, 0)
+            End If
             CPGridTbl.Rows.RemoveAt(VIndex)
             If CPGridTbl.Rows.Count <> 0 Then
                 ' After a removal the previous row becomes current, or row 0 when the first row
@@ -695,15 +702,15 @@ Public Class CP_Wizard
                 Exit Sub
             End Try
             'Flush Grid
+            CPGrid.DataSource = Nothing
             CPGridTbl.Clear()
             If CPFileReading(VTmpFile) Then
-                ' Bound again: Mono's read-only DataGrid loses track of a table that was empty.
-                CPGrid.DataSource = Nothing : CPGrid.DataSource = CPGridTbl
                 GetSumRates()
                 TP4ToTSec.Text = "Total Securities : " & CPGridTbl.Rows.Count()
             Else
                 TP4ToTSec.Text = "Total Securities : 0"
             End If
+            CPGrid.DataSource = CPGridTbl
             DataFile.Text = ""
             Add_Symbol.Focus()
         Else

@@ -68,6 +68,31 @@ Public Class PortfolioTests
     End Sub
 
     <Fact>
+    Public Sub RemoveTakesOutTheCurrentSecurity()
+        DemoData()
+        Dim wizard As CP_Wizard = CreatePortfolio("Trimmed", Sub(w)
+                                                                For Each symbol As String In {"AAPL", "GE", "XOM"}
+                                                                    TypeIn(w, symbol, "10")
+                                                                Next
+                                                                w.CPGrid.CurrentCell = New DataGridCell(1, 0)
+                                                                w.TP4BTN_Del.PerformClick()
+                                                                Assert.Equal({"AAPL", "XOM"}, {w.CPGrid(0, 0), w.CPGrid(1, 0)})
+                                                                ' The row before the removed one is current now.
+                                                                w.TP4BTN_Del.PerformClick()
+                                                                Assert.Equal("XOM", w.CPGrid(0, 0))
+                                                                ' Emptied, then filled again.
+                                                                w.TP4BTN_Del.PerformClick()
+                                                                For Each symbol As String In {"IBM", "KO"}
+                                                                    TypeIn(w, symbol, "10")
+                                                                Next
+                                                                w.CPGrid.CurrentCell = New DataGridCell(1, 0)
+                                                                w.TP4BTN_Del.PerformClick()
+                                                            End Sub)
+        wizard.Btn_Next.PerformClick()
+        Assert.Equal({"IBM"}, Ui.ReadData("USR_P_Data.xml").Tables("Portfolio_Details").Select("PORTFOLIO_ID = 2").Select(Function(r) r("Portfolio_Security_Name")))
+    End Sub
+
+    <Fact>
     Public Sub CreateWithImportedSecurities()
         DemoData()
         Dim csv As String = Path.GetTempFileName()
